@@ -1,0 +1,131 @@
+Imports System.Windows.Forms
+Imports System.IO
+Imports System.Data
+
+Partial Public Class MonsterControl
+    Inherits System.Windows.Forms.UserControl
+
+    Public Sub SaveMonster()
+        ' The Enter handler is detached while the dialog is open, so focus returning to the panel
+        ' cannot reload the monster in the middle of the save.
+        RemoveHandler Me.Enter, AddressOf frm_Item_Enter
+        ' Or evaluates both sides, so AnyChanced always runs.
+        If AnyChanced(CompareMonster) Or CellChanged Then
+            If MessageBox.Show(String.Format("Save Monster {0} ?", _SelectedMonster.FileName), "Save Changes?",
+                               MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                UpdateMonster()
+                InitialisizeMonster()
+            End If
+        End If
+        AddHandler Me.Enter, AddressOf frm_Item_Enter
+    End Sub
+
+    Private Sub frm_Item_Enter(sender As Object, e As EventArgs)
+        InitialisizeMonster()
+    End Sub
+
+    Private Sub tb_Monster_Shadow_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs)
+        ' If no field value matches, e.Value is left as it was.
+        For Each Field As System.Reflection.FieldInfo In GetType(Monster.Monster_SizeLevel).GetFields()
+            If e.ListItem.ToString = Field.GetValue(GetType(Monster.Monster_SizeLevel)) Then e.Value = Field.Name
+        Next
+    End Sub
+
+    Private Sub tb_Monster_Type_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs)
+        For Each Field As System.Reflection.FieldInfo In GetType(Monster.Monster_Type).GetFields()
+            If e.ListItem.ToString = Field.GetValue(GetType(Monster.Monster_Type)) Then e.Value = Field.Name
+        Next
+    End Sub
+
+    Private Sub tb_Monster_State_Format(sender As Object, e As ListControlConvertEventArgs)
+        If e.ListItem Is Nothing Then
+            Exit Sub
+        End If
+        If e.ListItem.ToString = "Àû" Then
+            e.Value = "True"
+        Else
+            e.Value = "False"
+        End If
+    End Sub
+
+    Private Sub cb_Monster_ActivityTime_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs)
+        If e.ListItem Is Nothing Then
+            Exit Sub
+        End If
+        Select Case e.ListItem.ToString
+            Case "³·"
+                e.Value = "Day"
+            Case "¹ã"
+                e.Value = "Night"
+            Case Else
+                ' Any unrecognised item is shown as "No".
+                e.Value = "No"
+        End Select
+    End Sub
+
+    Private Sub dgw_Log_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+        If TypeOf e.Value Is Logfile.ErrorType Then
+            e.Value = CType(CInt(e.Value), Logfile.ErrorType).ToString
+        End If
+    End Sub
+
+    Private Sub TC_Monster_SelectedIndexChanged(sender As Object, e As EventArgs)
+        If _SelectedMonster Is Nothing Then
+            Exit Sub
+        End If
+        ' The text is only re-parsed when it differs from OldTextFile, and the parsed monster
+        ' keeps its current file name.
+        If OldTextFile <> PriTaTorTextBox1.Text Then
+            Dim ListOfMonster As New List(Of String)
+            ListOfMonster.AddRange(PriTaTorTextBox1.Lines)
+            _SelectedMonster = Monster.Parse(ListOfMonster, _SelectedMonster.FileName)
+            CurrentMonster = _SelectedMonster
+        End If
+    End Sub
+
+    Private Sub FillSpawnInMap()
+        dgv_SpawnInMap.Rows.Clear()
+        dgv_SpawnInMap.Columns.Clear()
+
+        Dim NewColumn As DataGridViewTextBoxColumn
+        For Each Field As Reflection.FieldInfo In GetType(Variablen.SpawnInMaps).GetFields()
+            NewColumn = New DataGridViewTextBoxColumn
+            NewColumn.Name = Field.Name
+            NewColumn.ValueType = Field.FieldType
+            NewColumn.HeaderText = Field.Name
+            dgv_SpawnInMap.Columns.Add(NewColumn)
+        Next
+
+        For Each SpawnInMap As Variablen.SpawnInMaps In Variablen.SpawnInMap(CurrentMonster)
+            ' Values are passed by position, so their order must match the columns built from the
+            ' SpawnInMaps fields above.
+            dgv_SpawnInMap.Rows.Add(SpawnInMap.Map_ID, SpawnInMap.Map_FileName, SpawnInMap.SpawnType)
+        Next
+    End Sub
+
+    Private Sub dgv_SpawnInMap_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+        If dgv_SpawnInMap.SelectedRows.Count = 0 Then Exit Sub
+        ' The "Map_ID" cell exists because each column is named after a SpawnInMaps field.
+        Dim frm As New frm_Map_New(CType(Variablen.DataTable_Map.Select("ID=" & dgv_SpawnInMap.SelectedRows(0).Cells("Map_ID").Value)(0).Item("Object"), Map.a))
+    End Sub
+
+    Private Sub ReleadToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        If _SelectedMonster Is Nothing Then Exit Sub
+        Dim NewObject As Monster.b = Monster.Load(Path.Combine(Variablen.PathOfMonsters, _SelectedMonster.FileName))
+        ' If the load returns Nothing, the table and the current monster are left unchanged.
+        If NewObject Is Nothing Then Exit Sub
+        ' Single quotes are doubled because the file name goes inside a quoted DataTable.Select
+        ' filter.
+        Dim Row As DataRow = DataTable_Monster.Select(String.Format("FileName='{0}'", _SelectedMonster.FileName.Replace("'", "''")))(0)
+        Dim I As Integer = CType(Row("ID"), Integer)
+        DataTable_Monster.Rows.Remove(Row)
+
+        ' The reloaded monster is added back under the old ID, so the ID stays the same across the
+        ' reload.
+        AddToDatatable(DataTable_Monster, NewObject, I)
+        ' The table is queried again so that CurrentMonster points to the newly added row's
+        ' object.
+        CurrentMonster = DataTable_Monster.Select(String.Format("FileName='{0}'", _SelectedMonster.FileName.Replace("'", "''")))(0)("Object")
+
+    End Sub
+End Class

@@ -1,0 +1,23 @@
+''' <summary>
+''' Edit window for one item; the constructor also shows it.
+''' </summary>
+Public Class frm_Item_New
+    Private _SelectedItem As Items.Item
+
+    Public Sub New(ByVal myItem As Items.Item)
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+        ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        _SelectedItem = myItem
+
+        ItemContol1.CurrentItem = _SelectedItem
+
+        Show()
+    End Sub
+
+    Private Sub frm_Item_New_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' The title comes from the item's name, so myItem must not be Nothing.
+        Text = _SelectedItem.ZhoonName.J_Name
+    End Sub
+End Class

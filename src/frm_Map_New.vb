@@ -1,0 +1,27 @@
+Public Class frm_Map_New
+    Public Property _CurrentMap As Map.a
+        Get
+            Return MapControl1.CurrentMap
+        End Get
+        Set(ByVal value As Map.a)
+            MapControl1.CurrentMap = value
+        End Set
+    End Property
+
+    Public Sub New(ByVal Map As Map.a)
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+
+        ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        _CurrentMap = Map
+        ' With AutoSize on, the window may grow to fit the map control but never shrinks.
+        SetAutoSizeMode(Windows.Forms.AutoSizeMode.GrowOnly)
+        Show()
+    End Sub
+
+    Private Sub frm_Map_New_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Title is the file name without folders.
+        Text = IO.Path.GetFileName(_CurrentMap.FileName)
+    End Sub
+End Class
