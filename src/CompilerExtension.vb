@@ -1,5 +1,6 @@
 Public Module CompilerExtension
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Function GetValueOrNull(Of T As Structure)(ByVal valueAsString As String) As T?
         If String.IsNullOrEmpty(valueAsString) Then Return Nothing
 

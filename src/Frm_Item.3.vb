@@ -139,8 +139,8 @@ Partial Public Class frm_Item
     Private Sub dgw_DropInformation_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgw_DropInformation.CellFormatting
         ' The monster column holds the FolderType object itself. The double-click handler needs
         ' that raw value, so only the display text is replaced.
-        If TypeOf e.Value Is Monster.FolderType Then
-            Dim Monster As Monster.FolderType
+        If TypeOf e.Value Is Monster.MonsterData Then
+            Dim Monster As Monster.MonsterData
             Monster = e.Value
             e.Value = Monster.Name
             e.FormattingApplied = True
@@ -187,7 +187,7 @@ Partial Public Class frm_Item
             Exit Sub
         End If
 
-        If TypeOf dgw(ColumnIndex, RowIndex).Value Is Monster.FolderType Then
+        If TypeOf dgw(ColumnIndex, RowIndex).Value Is Monster.MonsterData Then
 
             Dim frmMonster As New frm_Monster(dgw(ColumnIndex, RowIndex).Value)
         End If

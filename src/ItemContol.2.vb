@@ -96,7 +96,7 @@ Partial Public Class ItemContol
         ' returns.
         _SelectedItem = Item
         Me.ZeigeItem()
-        WriteErrorLogToTable(_SelectedItem._IsCorrupt)
+        WriteErrorLogToTable(dgw_Log, _SelectedItem._IsCorrupt)
         ' AppendLine ends every line with a line break, including the last one. An empty
         ' _FullTextFile gives empty text.
         Dim b As New Text.StringBuilder

@@ -3,53 +3,6 @@ Partial Public Class ItemContol
     Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
-    ''' Builds one column per public field of ItemError and one row per entry of ErrorMessage. Every
-    ''' field must be a list at least as long as ErrorMessage. Row values are added in field order,
-    ''' so they line up with the columns only while each field is one of the three list types below.
-    ''' </summary>
-    Private Sub WriteErrorLogToTable(ByVal mobject As Object)
-        ' Clearing first keeps repeated calls from stacking columns. A non-ItemError argument
-        ' leaves the grid empty.
-        dgw_Log.Columns.Clear()
-        dgw_Log.Rows.Clear()
-        If TypeOf mobject Is Items.ItemError Then
-            Dim CCLM As Items.ItemError = DirectCast(mobject, Items.ItemError)
-            Dim CCL_FieldInfos() As FieldInfo = GetType(Items.ItemError).GetFields
-
-            For i As Integer = 0 To CCL_FieldInfos.Length - 1
-                Dim CCL_FieldInfo As FieldInfo = CCL_FieldInfos(i)
-                Dim Col As New DataGridViewTextBoxColumn
-                Col.Name = "Col_" & CCL_FieldInfo.Name
-                Col.HeaderText = CCL_FieldInfo.Name
-                ' Assumes each field is a generic list. The column takes the list's element type.
-                Col.ValueType = CCL_FieldInfo.FieldType.GetGenericArguments(0)
-                dgw_Log.Columns.Add(Col)
-            Next
-
-            For i As Integer = 0 To CCLM.ErrorMessage.Count - 1
-                Dim RowValue As New List(Of Object)
-                For Each CCL_FieldInfo As FieldInfo In GetType(Items.ItemError).GetFields
-                    If TypeOf CCL_FieldInfo.GetValue(CCLM) Is List(Of Integer) Then
-                        Dim L As List(Of Integer) = DirectCast(CCL_FieldInfo.GetValue(CCLM), List(Of Integer))
-
-                        RowValue.Add(Integer.Parse(L(i)))
-                    End If
-                    If TypeOf CCL_FieldInfo.GetValue(CCLM) Is List(Of String) Then
-                        Dim L As List(Of String) = DirectCast(CCL_FieldInfo.GetValue(CCLM), List(Of String))
-
-                        RowValue.Add(L(i))
-                    End If
-                    If TypeOf CCL_FieldInfo.GetValue(CCLM) Is List(Of Logfile.ErrorType) Then
-                        Dim L As List(Of Logfile.ErrorType) = DirectCast(CCL_FieldInfo.GetValue(CCLM), List(Of Logfile.ErrorType))
-
-                        RowValue.Add(L(i))
-                    End If
-                Next
-                dgw_Log.Rows.Add(RowValue.ToArray)
-            Next
-        End If
-    End Sub
-    ''' <summary>
     ''' Shows each field in the control whose name contains "_item_" and records the shown value in
     ''' CompareItem as the baseline SaveItem checks for changes.
     ''' </summary>
@@ -160,7 +113,7 @@ Partial Public Class ItemContol
         dgw_DropInformation.Columns.Add("Drop_Chance_In_Prozent", "Drop Chance %")
         ' The chance goes into two cells as the same Double. CellFormatting renders each column
         ' differently.
-        For Each mPair As KeyValuePair(Of Monster.b, String) In GetAllMonstersCanDropItem(mItem.Code)
+        For Each mPair As KeyValuePair(Of Monster.MonsterData, String) In GetAllMonstersCanDropItem(mItem.Code)
             Dim mChance As Double = GetDropChance(mPair.Key, mItem.Code)
             dgw_DropInformation.Rows.Add(mPair.Key, mPair.Value, mChance, mChance)
         Next
@@ -183,10 +136,10 @@ Partial Public Class ItemContol
         End If
     End Sub
     Private Sub dgw_DropInformation_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgw_DropInformation.CellFormatting
-        ' The cell keeps the Monster.b object and only displays its Name, so the double-click
+        ' The cell keeps the Monster.MonsterData object and only displays its Name, so the double-click
         ' handler can read the object back.
-        If TypeOf e.Value Is Monster.b Then
-            Dim mM As Monster.b = DirectCast(e.Value, Monster.b)
+        If TypeOf e.Value Is Monster.MonsterData Then
+            Dim mM As Monster.MonsterData = DirectCast(e.Value, Monster.MonsterData)
             e.Value = mM.Name
             e.FormattingApplied = True
         End If
@@ -225,8 +178,8 @@ Partial Public Class ItemContol
         If columnIndex < 0 Or rowIndex < 0 Then
 
         Else
-            If TypeOf dgw.Item(columnIndex, rowIndex).Value Is Monster.b Then
-                Dim mFrm As New frm_Monster_New(DirectCast(dgw.Item(columnIndex, rowIndex).Value, Monster.b))
+            If TypeOf dgw.Item(columnIndex, rowIndex).Value Is Monster.MonsterData Then
+                Dim mFrm As New frm_Monster_New(DirectCast(dgw.Item(columnIndex, rowIndex).Value, Monster.MonsterData))
             End If
         End If
     End Sub
@@ -235,8 +188,8 @@ Partial Public Class ItemContol
     ''' </summary>
     Public Sub UpdateItem()
         UpdateClassObject(Me, "_item_", _SelectedItem)
-        UpdateItemTextFile(_SelectedItem)
-        SaveItemFile(_SelectedItem, True, Nothing)
+        Items.UpdateItemTextFile(_SelectedItem)
+        Items.SaveItemFile(_SelectedItem, True, Nothing)
     End Sub
     Public Sub SaveItem()
         If AnyChanced(CompareItem) Then

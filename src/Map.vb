@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Holds one parsed map. The fields in class a stay Nothing until Parse reads an existing map file.
+''' Holds one parsed map. The fields in class MapData stay Nothing until Parse reads an existing map file.
 ''' </summary>
 Public Class Map
     Public Structure MapError
@@ -49,7 +49,7 @@ Public Class Map
         ''' </summary>
         Public BossAppearingHours As List(Of Integer?)
     End Class
-    Public Class a
+    Public Class MapData
         '(char[260])*최대동시출현수 $num1
         '(char[260])*출현간격 $num1 $num2
         '(char[260])*출현수 $num1
@@ -95,8 +95,8 @@ Public Class Map
     End Function
 
 
-    Public Shared Function Parse(ByVal FileName As String) As a
-        Dim Back As New a
+    Public Shared Function Parse(ByVal FileName As String) As MapData
+        Dim Back As New MapData
 
         ' A missing file returns an a whose lists and file names are Nothing. Callers must check
         ' before using _FullTextFile.
@@ -288,10 +288,9 @@ Public Class Map
         Return Back
     End Function
     ''' <summary>
-    ''' Passed ByRef because the caller's map is replaced at the end by a fresh Parse of the file
-    ''' under Variablen.PathOfMaps.
+    ''' Rebuilds the map's text from BaseMap.txt and its values; SaveMapFile writes it.
     ''' </summary>
-    Public Shared Function UpdateMapTextFile(ByRef ThisMap As Map.a) As Boolean
+    Public Shared Function UpdateMapTextFile(ByRef ThisMap As Map.MapData) As Boolean
         Dim Back As Boolean = False
         Dim Endwert As Integer = ThisMap._FullTextFile.Count - 1
         Dim New_FullText As New List(Of String)
@@ -375,11 +374,11 @@ Public Class Map
             LastValue = ThisMap.LimitMax
             CMDParse.UpdateCommand(Zeile, Command, LastValue, New_FullText, GetType(iniCodes))
         Next
-        ThisMap = Parse(IO.Path.Combine(Variablen.PathOfMaps, ThisMap.FileName))
+        ThisMap._FullTextFile = New_FullText
         Return Back
     End Function
 
-    Public Shared Function SaveMapFile(ByVal MapToSave As Map.a, Optional ByVal CreateBackup As Boolean = True, Optional ByVal FileName As String = Nothing) As Boolean
+    Public Shared Function SaveMapFile(ByVal MapToSave As Map.MapData, Optional ByVal CreateBackup As Boolean = True, Optional ByVal FileName As String = Nothing) As Boolean
         Dim Back As Boolean = False
         ' In VB, String = Nothing is also true for "", so an empty name falls back to the map's
         ' own path too.

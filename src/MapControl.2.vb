@@ -35,14 +35,14 @@ Partial Public Class MapControl
     ''' <summary>
     ''' Get or set the current Map
     ''' </summary>
-    ''' <value>Map.a</value>
-    ''' <returns>Map.a</returns>
+    ''' <value>Map.MapData</value>
+    ''' <returns>Map.MapData</returns>
     ''' <remarks></remarks>
-    Public Property CurrentMap() As Map.a
+    Public Property CurrentMap() As Map.MapData
         Get
             Return _Map
         End Get
-        Set(ByVal value As Map.a)
+        Set(ByVal value As Map.MapData)
             ' Assigning Nothing is ignored, leaving the current map and its display unchanged.
             If value Is Nothing Then Exit Property
             _Map = value
@@ -107,7 +107,7 @@ Partial Public Class MapControl
 #Region " Inirialisize "
     Public Sub InitialisizeMap()
 
-        WriteErrorLogToTable(_Map._IsCorrupt)
+        WriteErrorLogToTable(dgw_Log, _Map._IsCorrupt)
 
         ptb_File.Text = ""
         Dim sb As New System.Text.StringBuilder
@@ -149,17 +149,17 @@ Partial Public Class MapControl
         ' All three columns use the same monster table.
         dgv_Col_MonsterName.ValueMember = "szName"
         dgv_Col_MonsterName.DisplayMember = "_DisplayName"
-        dgv_Col_MonsterName.ValueType = GetType(Monster.b)
+        dgv_Col_MonsterName.ValueType = GetType(Monster.MonsterData)
 
         dgv_Col_BossName.DataSource = Variablen.DataTable_Monster
         dgv_Col_BossName.ValueMember = "szName"
         dgv_Col_BossName.DisplayMember = "_DisplayName"
-        dgv_Col_BossName.ValueType = GetType(Monster.b)
+        dgv_Col_BossName.ValueType = GetType(Monster.MonsterData)
 
         dgv_Col_BossGuards.DataSource = Variablen.DataTable_Monster
         dgv_Col_BossGuards.ValueMember = "szName"
         dgv_Col_BossGuards.DisplayMember = "_DisplayName"
-        dgv_Col_BossGuards.ValueType = GetType(Monster.b)
+        dgv_Col_BossGuards.ValueType = GetType(Monster.MonsterData)
 
         'Spawn/NPC MENUS
         ms_Spawn = New ContextMenu
@@ -172,59 +172,10 @@ Partial Public Class MapControl
 
     End Sub
 
-    Public Sub WriteErrorLogToTable(ByVal mobject As Object)
-        dgw_Log.Columns.Clear()
-        dgw_Log.Rows.Clear()
-        ' For any other object, the log table is left with no columns and no rows.
-        If TypeOf mobject Is Map.MapError Then
-            Dim mMapError As Map.MapError = mobject
-
-            For Each Field As Reflection.FieldInfo In GetType(Map.MapError).GetFields
-                Dim c1 As New DataGridViewTextBoxColumn
-                c1.Name = "Col_" & Field.Name
-                c1.HeaderText = Field.Name
-                ' Every public field of MapError must be a generic List, because its element type
-                ' becomes the column type.
-                c1.ValueType = Field.FieldType.GetGenericArguments(0)
-                dgw_Log.Columns.Add(c1)
-            Next
-
-
-            ' The row count comes from ErrorMessage, so every list field must hold at least that
-            ' many entries. A field whose list type matches none of the three checks adds no cell,
-            ' and the cells after it shift one column left.
-            For Count As Integer = 0 To mMapError.ErrorMessage.Count - 1
-                Dim objects As New List(Of Object)
-
-                For Each Field As Reflection.FieldInfo In GetType(Map.MapError).GetFields
-                    If TypeOf Field.GetValue(mMapError) Is List(Of Integer) Then
-                        Dim intList As List(Of Integer) = Field.GetValue(mMapError)
-                        objects.Add(intList(Count))
-                    End If
-                    If TypeOf Field.GetValue(mMapError) Is List(Of String) Then
-                        Dim stringList As List(Of String) = Field.GetValue(mMapError)
-                        objects.Add(stringList(Count).ToString)
-                    End If
-                    If TypeOf Field.GetValue(mMapError) Is List(Of Logfile.ErrorType) Then
-                        Dim errorTypeList As List(Of Logfile.ErrorType) = Field.GetValue(mMapError)
-                        objects.Add(errorTypeList(Count))
-                    End If
-
-                Next
-                dgw_Log.Rows.Add(objects.ToArray)
-
-            Next
-            Return
-
-        End If
-
-
-    End Sub
-
     Private Sub ShowMap()
         CompareMaps.Clear()
 
-        Dim mMap As Map.a = _Map
+        Dim mMap As Map.MapData = _Map
         Dim Controls As New List(Of Control)
 
         Functions.DoToAllControls(Me, Controls)

@@ -66,9 +66,9 @@ Partial Public Class MapControl
             Found.Index = count
 
             ' A record with status, X and Z all zero counts as empty, so the entry from
-            ' Me.Item(count) is listed in its place.
+            ' Me(count), the default EmptySpawnFlag, is listed in its place.
             If (Found.Status = 0) And (Found.X = 0) And (Found.Z = 0) Then
-                lb_SpawnPoints.Items.Add(Me.Item(count))
+                lb_SpawnPoints.Items.Add(Me(count))
             Else
                 lb_SpawnPoints.Items.Add(Found)
             End If
@@ -105,7 +105,7 @@ Partial Public Class MapControl
 
 #Region "Date Grid View"
     Private Sub dgv_MapMonster_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles dgv_MapMonster.DragEnter
-        If e.Data.GetDataPresent(GetType(Monster.MonsterStruct)) Then
+        If e.Data.GetDataPresent(GetType(Monster.MonsterData)) Then
             ' Only MonsterStruct data gets a drop effect. Any other data is refused, and DragDrop
             ' never sees it.
             e.Effect = DragDropEffects.Copy Or DragDropEffects.Move
@@ -113,8 +113,8 @@ Partial Public Class MapControl
     End Sub
 
     Private Sub dgv_MapMonster_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles dgv_MapMonster.DragDrop
-        If e.Data.GetDataPresent(GetType(Monster.MonsterStruct)) Then
-            Dim Found = CType(e.Data.GetData(GetType(Monster.MonsterStruct)), Monster.MonsterStruct)
+        If e.Data.GetDataPresent(GetType(Monster.MonsterData)) Then
+            Dim Found = CType(e.Data.GetData(GetType(Monster.MonsterData)), Monster.MonsterData)
 
             CType(sender, DataGridView).Rows.Add(Found.szName, 100)
         End If

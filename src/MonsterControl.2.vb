@@ -5,6 +5,66 @@ Imports System.Data
 Partial Public Class MonsterControl
     Inherits System.Windows.Forms.UserControl
 
+    Public Property CurrentMonster() As Monster.MonsterData
+        Get
+            Return _SelectedMonster
+        End Get
+        Set(ByVal value As Monster.MonsterData)
+            ' Assigning Nothing is ignored, and the monster shown stays loaded.
+            If value Is Nothing Then Exit Property
+            _SelectedMonster = value
+            InitialisizeMonster()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Shows _SelectedMonster on every tab: fields, drops, the maps it spawns in, its text and log.
+    ''' </summary>
+    Public Sub InitialisizeMonster()
+        ' Each combo box offers the values of the structure its Format handler names.
+        For Each Pair In {New KeyValuePair(Of ComboBox, Type)(cb_Monster_SizeLevel, GetType(Monster.Monster_SizeLevel)),
+                          New KeyValuePair(Of ComboBox, Type)(cb_Monster_Type, GetType(Monster.Monster_Type)),
+                          New KeyValuePair(Of ComboBox, Type)(cb_Monster_State, GetType(Monster.Monster_State)),
+                          New KeyValuePair(Of ComboBox, Type)(cb_Monster_ActiveHour, GetType(Monster.ActiveHours)),
+                          New KeyValuePair(Of ComboBox, Type)(cb_Monster_Nature, GetType(Monster.Monster_Nature))}
+            Pair.Key.Items.Clear()
+            For Each Field As System.Reflection.FieldInfo In Pair.Value.GetFields()
+                Pair.Key.Items.Add(Field.GetValue(Nothing))
+            Next
+        Next
+        CompareMonster = New Dictionary(Of Control, Object)
+        ZeigeMonster(_SelectedMonster, Me, "tb_Monster_", CompareMonster)
+
+        GesamtDropRate = FillDropList(dgv_DropList, _SelectedMonster._FallItems, cb_ShowImages.Checked)
+        CellChanged = False
+        FillSpawnInMap()
+
+        PriTaTorTextBox1.T = GetType(Monster.Monster_Commands)
+        PriTaTorTextBox1.Text = String.Join(vbCrLf, _SelectedMonster._FullTextFile) & vbCrLf
+        OldTextFile = PriTaTorTextBox1.Text
+
+        WriteErrorLogToTable(dgw_Log, _SelectedMonster._IsCorrupt)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the controls and a changed drop list back into the monster, then saves its file.
+    ''' </summary>
+    Public Sub UpdateMonster()
+        UpdateClassObject(Me, "_monster_", _SelectedMonster)
+        If CellChanged Then _SelectedMonster._FallItems = ReadDropList(dgv_DropList)
+        Monster.UpdateMonsterTextFile(_SelectedMonster)
+        Monster.SaveMonsterFile(_SelectedMonster)
+    End Sub
+
+    Private Sub dgv_DropList_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_DropList.CellValueChanged
+        CellChanged = True
+    End Sub
+
+    Private Sub cb_ShowImages_CheckedChanged(sender As Object, e As EventArgs) Handles cb_ShowImages.CheckedChanged
+        If _SelectedMonster Is Nothing Then Exit Sub
+        GesamtDropRate = FillDropList(dgv_DropList, _SelectedMonster._FallItems, cb_ShowImages.Checked)
+    End Sub
+
     Public Sub SaveMonster()
         ' The Enter handler is detached while the dialog is open, so focus returning to the panel
         ' cannot reload the monster in the middle of the save.
@@ -20,24 +80,24 @@ Partial Public Class MonsterControl
         AddHandler Me.Enter, AddressOf frm_Item_Enter
     End Sub
 
-    Private Sub frm_Item_Enter(sender As Object, e As EventArgs)
+    Private Sub frm_Item_Enter(sender As Object, e As EventArgs) Handles Me.Enter
         InitialisizeMonster()
     End Sub
 
-    Private Sub tb_Monster_Shadow_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs)
+    Private Sub tb_Monster_Shadow_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs) Handles cb_Monster_SizeLevel.Format
         ' If no field value matches, e.Value is left as it was.
         For Each Field As System.Reflection.FieldInfo In GetType(Monster.Monster_SizeLevel).GetFields()
             If e.ListItem.ToString = Field.GetValue(GetType(Monster.Monster_SizeLevel)) Then e.Value = Field.Name
         Next
     End Sub
 
-    Private Sub tb_Monster_Type_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs)
+    Private Sub tb_Monster_Type_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs) Handles cb_Monster_Type.Format
         For Each Field As System.Reflection.FieldInfo In GetType(Monster.Monster_Type).GetFields()
             If e.ListItem.ToString = Field.GetValue(GetType(Monster.Monster_Type)) Then e.Value = Field.Name
         Next
     End Sub
 
-    Private Sub tb_Monster_State_Format(sender As Object, e As ListControlConvertEventArgs)
+    Private Sub tb_Monster_State_Format(sender As Object, e As ListControlConvertEventArgs) Handles cb_Monster_State.Format
         If e.ListItem Is Nothing Then
             Exit Sub
         End If
@@ -48,7 +108,7 @@ Partial Public Class MonsterControl
         End If
     End Sub
 
-    Private Sub cb_Monster_ActivityTime_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs)
+    Private Sub cb_Monster_ActivityTime_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs) Handles cb_Monster_ActiveHour.Format
         If e.ListItem Is Nothing Then
             Exit Sub
         End If
@@ -63,13 +123,13 @@ Partial Public Class MonsterControl
         End Select
     End Sub
 
-    Private Sub dgw_Log_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dgw_Log_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgw_Log.CellFormatting
         If TypeOf e.Value Is Logfile.ErrorType Then
             e.Value = CType(CInt(e.Value), Logfile.ErrorType).ToString
         End If
     End Sub
 
-    Private Sub TC_Monster_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TC_Monster_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TC_Monster.SelectedIndexChanged
         If _SelectedMonster Is Nothing Then
             Exit Sub
         End If
@@ -103,15 +163,15 @@ Partial Public Class MonsterControl
         Next
     End Sub
 
-    Private Sub dgv_SpawnInMap_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dgv_SpawnInMap_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles dgv_SpawnInMap.MouseDoubleClick
         If dgv_SpawnInMap.SelectedRows.Count = 0 Then Exit Sub
         ' The "Map_ID" cell exists because each column is named after a SpawnInMaps field.
-        Dim frm As New frm_Map_New(CType(Variablen.DataTable_Map.Select("ID=" & dgv_SpawnInMap.SelectedRows(0).Cells("Map_ID").Value)(0).Item("Object"), Map.a))
+        Dim frm As New frm_Map_New(CType(Variablen.DataTable_Map.Select("ID=" & dgv_SpawnInMap.SelectedRows(0).Cells("Map_ID").Value)(0).Item("Object"), Map.MapData))
     End Sub
 
-    Private Sub ReleadToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ReleadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReleadToolStripMenuItem.Click
         If _SelectedMonster Is Nothing Then Exit Sub
-        Dim NewObject As Monster.b = Monster.Load(Path.Combine(Variablen.PathOfMonsters, _SelectedMonster.FileName))
+        Dim NewObject As Monster.MonsterData = Monster.Load(Path.Combine(Variablen.PathOfMonsters, _SelectedMonster.FileName))
         ' If the load returns Nothing, the table and the current monster are left unchanged.
         If NewObject Is Nothing Then Exit Sub
         ' Single quotes are doubled because the file name goes inside a quoted DataTable.Select

@@ -188,7 +188,7 @@ Partial Public Class MonsterControl
     ''' This starts as Nothing and is set from outside this declaration. Any member that reads it
     ''' before a monster is assigned must handle Nothing.
     ''' </summary>
-    Private _SelectedMonster As Monster.Monster
+    Private _SelectedMonster As Monster.MonsterData
     ''' <summary>
     ''' Each key is the editing control itself, so every control can have at most one stored value.
     ''' Adding the same control twice with Add throws, while the indexer overwrites the old value.

@@ -1061,8 +1061,9 @@ Public Class NPChar
                 CMDParse.UpdateCommand(line, Command, CType(ThisNPC.WingQuestNpc, Nullable(Of Single)), ToR, GetType(NPChar.NPC_Commands))
                 Command = "*²ÎÀÌÁö·Õ"
                 CMDParse.UpdateCommand(line, Command, ThisNPC.WowEvent, ToR, GetType(NPChar.NPC_Commands))
-                ThisNPC.ZhoonName.Save(System.IO.Path.Combine(Variablen.PathOfNPC, ThisNPC.ZhoonPath))
             Next index
+            ThisNPC.ZhoonName.Save(System.IO.Path.Combine(Variablen.PathOfNPC, ThisNPC.ZhoonPath))
+            ThisNPC._FullTextFile = ToR
         End If
         Return RetVal
     End Function

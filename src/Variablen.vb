@@ -98,15 +98,15 @@ Public Class Variablen
         Dim _Rows() As DataRow = Variablen.DataTable_Item.Select($"Code='{Replace(ItemCode.ToUpper, "'", "''")}'")
         If _Rows.Count > 0 Then GetItemByItemCode = _Rows(0)("Object")
     End Function
-    Public Shared Function GetMonsterByMonsterName(MapName As String) As PriTaTor.Monster.MSF
+    Public Shared Function GetMonsterByMonsterName(MapName As String) As PriTaTor.Monster.MonsterData
         GetMonsterByMonsterName = Nothing
         Dim _Rows() As DataRow = Variablen.DataTable_Monster.Select($"szName='{Replace(MapName, "'", "''")}'")
         If Not _Rows.Count = 0 Then GetMonsterByMonsterName = _Rows(0)("Object")
     End Function
-    Public Shared Function GetAllMonstersCanDropItem(ItemCode As String) As Dictionary(Of PriTaTor.Monster.MSF, String)
-        GetAllMonstersCanDropItem = New Dictionary(Of Monster.MSF, String)
+    Public Shared Function GetAllMonstersCanDropItem(ItemCode As String) As Dictionary(Of PriTaTor.Monster.MonsterData, String)
+        GetAllMonstersCanDropItem = New Dictionary(Of Monster.MonsterData, String)
         For Each MSFRow As DataRow In Variablen.DataTable_Monster.Rows
-            Dim Monster As PriTaTor.Monster.MSF = MSFRow("Object")
+            Dim Monster As PriTaTor.Monster.MonsterData = MSFRow("Object")
             ' Setting AlreadyAdded skips the fall-item scan, and the inner Exit For stops at the
             ' first match. Dictionary.Add throws on a monster that is already a key.
             Dim AlreadyAdded As Boolean = False
@@ -150,7 +150,7 @@ Public Class Variablen
             End If
         Next
     End Function
-    Public Shared Function GetDropChance(Monster As Monster.MSF, Itemcode As String) As Double
+    Public Shared Function GetDropChance(Monster As Monster.MonsterData, Itemcode As String) As Double
         GetDropChance = 0 '0%
         Dim All_Ratings As Double = 0
         Dim this_Rating As Double = 0
@@ -202,6 +202,7 @@ Public Class Variablen
         Dim Bitsinfo = bytes(0) '1 byte :xoptioncode
         Dim height As Integer = BitConverter.ToInt16(bytes, 12)
         Dim width As Integer = BitConverter.ToInt16(bytes, 14)
+        ReadPTTgaFile = ImageOperators.ConvertTga2Bmp(File)
     End Function
     Public Shared Sub UpdateClassObject(Form As Control, ControlNamePartToRemove As String, ByRef Obj As Object)
         Dim ControlsOnForm As New List(Of Control)
@@ -338,17 +339,17 @@ Public Class Variablen
     ''' <summary>
     ''' Fills the controls from the object's fields and rebuilds CompareMonster as the snapshot that
     ''' AnyChanced compares against. Here only RemoveControlString's length is stripped from the
-    ''' control name, with no +2 as in UpdateClassObject. Every control found must have a name at
-    ''' least that long, or Remove throws.
+    ''' control name, with no +2 as in UpdateClassObject. Controls with shorter names are passed
+    ''' over.
     ''' </summary>
-    Public Sub ZeigeMonster(ObjectType As Object, Controls As Control, RemoveControlString As String, ByRef CompareMonster As Dictionary(Of Object, Object))
+    Public Shared Sub ZeigeMonster(ObjectType As Object, Controls As Control, RemoveControlString As String, ByRef CompareMonster As Dictionary(Of Control, Object))
         Dim ControlsOnFormWithoutGroupBox As New List(Of Control)
         Functions.DoToAllControls(Controls, ControlsOnFormWithoutGroupBox)
         CompareMonster.Clear()
         For Each FieldM As Reflection.FieldInfo In ObjectType.GetType.GetFields
             Dim FieldAlreadyInserted As Boolean = False
             For Each ControlInFormWithoutLabel As Control In ControlsOnFormWithoutGroupBox
-                If (ControlInFormWithoutLabel.Name.ToLower.Remove(0, RemoveControlString.Length) = FieldM.Name.ToLower) Then  'SzName = TextBO DisplayName
+                If ControlInFormWithoutLabel.Name.Length >= RemoveControlString.Length AndAlso (ControlInFormWithoutLabel.Name.ToLower.Remove(0, RemoveControlString.Length) = FieldM.Name.ToLower) Then  'SzName = TextBO DisplayName
                     'Nur Felder die auch auf der Form zu finden sind !
                     FieldAlreadyInserted = True
                     If (TypeOf ControlInFormWithoutLabel Is TextBox) Then
@@ -478,7 +479,7 @@ Public Class Variablen
     ''' One entry is added per matching actor, boss or guard, so the same map can appear more than
     ''' once. A monster that is both a boss and a guard on a map gets two entries.
     ''' </summary>
-    Public Shared Function SpawnInMap(Monster As Monster.MSF) As List(Of SpawnInMaps)
+    Public Shared Function SpawnInMap(Monster As Monster.MonsterData) As List(Of SpawnInMaps)
         SpawnInMap = New List(Of SpawnInMaps)
         For Each Row As DataRow In Variablen.DataTable_Map.Rows
             Dim MapExtraInfo = New Variablen.SpawnInMaps
@@ -522,10 +523,10 @@ Public Class Variablen
     End Function
 
     ''' <summary>
-    ''' Builds the monster table's columns rather than updating a row. A second call throws on the
-    ''' duplicate "ID" column. It always returns False.
+    ''' Builds a table's columns for the objects of RowType rather than updating a row. A second
+    ''' call throws on the duplicate "ID" column. It always returns False.
     ''' </summary>
-    Public Function UpdateMonsterDataRow(_Monster As Monster.MSF) As Boolean
+    Public Shared Function UpdateMonsterDataRow(DataTable_Monster As DataTable, RowType As Type) As Boolean
         UpdateMonsterDataRow = False
         Dim _index As Integer = 0
         Dim C As New DataColumn
@@ -539,13 +540,13 @@ Public Class Variablen
         DataTable_Monster.Columns.Add(C)
 
         C = New DataColumn
-        C.DataType = GetType(Monster.MSF)
+        C.DataType = RowType
         C.ReadOnly = True
         C.Caption = "Monster_Object"
         C.ColumnName = "Object"
         DataTable_Monster.Columns.Add(C)
 
-        For Each v As Reflection.FieldInfo In GetType(Monster.MSF).GetFields
+        For Each v As Reflection.FieldInfo In RowType.GetFields
             Dim PropertyColumn As New DataColumn
             With PropertyColumn
                 .Caption = v.Name
@@ -565,5 +566,58 @@ Public Class Variablen
 
         Return UpdateMonsterDataRow
     End Function
+
+    ''' <summary>
+    ''' Reads PriTaTor_Settings.ini from the program's folder and turns on the logs.
+    ''' </summary>
+    Public Shared Sub ReadSettings()
+        For Each Line As String In IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "PriTaTor_Settings.ini"), System.Text.Encoding.GetEncoding(1252))
+            Dim Values() As Object = Nothing
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ServerPath, CMDParse.ValueType.AsString, Values) Then PathOfServer = IO.Path.GetFullPath(Values(0))
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ServerItemsPath, CMDParse.ValueType.AsString, Values) Then ItemPartPath = Values(0)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ServerMonsterPath, CMDParse.ValueType.AsString, Values) Then MonsterPartPath = Values(0)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ServerMapPath, CMDParse.ValueType.AsString, Values) Then MapPartPath = Values(0)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ItemPicturePath, CMDParse.ValueType.AsString, Values) Then Path_Client_SinImages_Items = Values(0)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.MonsterSelectorColumns, CMDParse.ValueType.AsString, Values) Then Visible_MonsterColumns = String.Join(" ", Values).Split(" "c)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ItemSelectorColumns, CMDParse.ValueType.AsString, Values) Then Visible_ItemColumns = String.Join(" ", Values).Split(" "c)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ErrorLogLevel, CMDParse.ValueType.AsString, Values) Then ErrorLogLevel = CInt(Values(0))
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ZhoonNameCommand, CMDParse.ValueType.AsString, Values) Then ZhoonNameCommand = Values(0)
+            If CMDParse.GetValue(Line, PriTaTorSettingsCommands.ZhoonChatCommand, CMDParse.ValueType.AsString, Values) Then ZhoonChatCommand = Values(0)
+        Next
+        Logfile.MonsterLog = True
+        Logfile.ItemLog = True
+        Logfile.MapLog = True
+        Logfile.NPCLog = True
+        Logfile.ZhoonLog = True
+    End Sub
+
+    ''' <summary>
+    ''' Builds the four tables anew and loads the server's files into them: items first, as the
+    ''' monsters' drops name them, then monsters, which the maps name, then maps and NPCs.
+    ''' </summary>
+    Public Shared Sub LoadTables()
+        DataTable_Item = New DataTable
+        DataTable_Monster = New DataTable
+        DataTable_Map = New DataTable
+        DataTable_NPC = New DataTable
+        UpdateMonsterDataRow(DataTable_Item, GetType(Items.Item))
+        UpdateMonsterDataRow(DataTable_Monster, GetType(Monster.MonsterData))
+        UpdateMonsterDataRow(DataTable_Map, GetType(Map.MapData))
+        UpdateMonsterDataRow(DataTable_NPC, GetType(NPChar.NPC))
+        For Each File As String In IO.Directory.GetFiles(PathOfItems, "*.txt")
+            AddToDatatable(DataTable_Item, New Items().Load(File), DataTable_Item.Rows.Count)
+        Next
+        For Each File As String In IO.Directory.GetFiles(PathOfMonsters, "*.inf")
+            Dim ThisMonster As Monster.MonsterData = Monster.Load(File)
+            ThisMonster._DisplayName = String.Format("{0} ({1})", ThisMonster.ZhoonName.J_Name, ThisMonster.szName)
+            AddToDatatable(DataTable_Monster, ThisMonster, DataTable_Monster.Rows.Count)
+        Next
+        For Each File As String In IO.Directory.GetFiles(PathOfMaps, "*" & Map.MapFileEnding.SpawnMonster)
+            AddToDatatable(DataTable_Map, Map.Parse(File), DataTable_Map.Rows.Count)
+        Next
+        For Each File As String In IO.Directory.GetFiles(PathOfNPC, "*.npc")
+            AddToDatatable(DataTable_NPC, NPChar.Load(File), DataTable_NPC.Rows.Count)
+        Next
+    End Sub
 
 End Class

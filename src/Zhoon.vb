@@ -161,7 +161,8 @@ Public Class Zhoon
                         Zeilen(Index) = m_ZhoonCommands.J_NameCommand & " " & Chr(34) & J_Name & Chr(34)
                     End If
                 Next
-                'Chat
+                'Chat: the file's chat lines are replaced by the current ones
+                Zeilen.RemoveAll(Function(Zeile) Zeile.ToLower.StartsWith(m_ZhoonCommands.J_ChatCommand.ToLower))
                 For Each Chat As String In m_J_Chat
                     Zeilen.Add(m_ZhoonCommands.J_ChatCommand & " " & Chr(34) & Chat & Chr(34))
                 Next

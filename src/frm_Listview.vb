@@ -55,7 +55,7 @@ Public Class frm_Listview
         ' Cases follow the order of entries added in Fill_Search; reordering one needs the other.
         Select Case cb.SelectedIndex
             Case 0
-                t = New Monster.b()
+                t = New Monster.MonsterData()
                 UC_DataViewer1.Data = Variablen.DataTable_Monster
                 UC_DataViewer1.Visiblecolumns = Variablen.Visible_MonsterColumns
             Case 1
@@ -63,7 +63,7 @@ Public Class frm_Listview
                 UC_DataViewer1.Data = Variablen.DataTable_Item
                 UC_DataViewer1.Visiblecolumns = Variablen.Visible_ItemColumns
             Case 2
-                t = New Map.a()
+                t = New Map.MapData()
                 UC_DataViewer1.Data = Variablen.DataTable_Map
                 ' Maps and NPCs show only their file name column.
                 UC_DataViewer1.Visiblecolumns = New String() {"FileName"}
@@ -72,6 +72,9 @@ Public Class frm_Listview
                 UC_DataViewer1.Data = Variablen.DataTable_NPC
                 UC_DataViewer1.Visiblecolumns = New String() {"FileName"}
         End Select
+
+        ' The filter box offers the field names of the chosen type.
+        UC_DataViewer1.IntelliSenceWordAdd(t.GetType.GetFields.Select(Function(Field) Field.Name).ToList)
 
         ' Applied after every switch, so whichever table was just bound stays read-only and
         ' selects whole rows.

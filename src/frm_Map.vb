@@ -6,14 +6,14 @@ Public Class frm_Map
     ''' dictionary is Shared, every open map window uses the same one.
     ''' </summary>
     Public Shared CompareMaps As New Dictionary(Of Control, Object)
-    Dim mMap As Map.a
+    Dim mMap As Map.MapData
     ''' <summary>
     ''' Set by grid drops and grid edits. Text box edits are detected separately by comparing
     ''' against CompareMaps.
     ''' </summary>
     Public MapsAreDirty = False
 
-    Public Sub New(ByVal Map As Map.a)
+    Public Sub New(ByVal Map As Map.MapData)
         MyBase.New()
         Me.InitializeComponent()
         Me.mMap = Map
@@ -134,7 +134,7 @@ Public Class frm_Map
         ' again, the type check further down shows the name and level. An unknown name stays as
         ' plain text in this grid.
         If e.ColumnIndex = 0 And TypeOf e.Value Is String Then
-            Dim m As Monster.B = Variablen.GetMonsterByMonsterName(e.Value)
+            Dim m As Monster.MonsterData = Variablen.GetMonsterByMonsterName(e.Value)
             If m Is Nothing Then
                 Exit Sub
             End If
@@ -146,8 +146,8 @@ Public Class frm_Map
                 e.FormattingApplied = True
             End If
         End If
-        If TypeOf e.Value Is Monster.B Then
-            Dim m As Monster.B = CType(e.Value, Monster.B)
+        If TypeOf e.Value Is Monster.MonsterData Then
+            Dim m As Monster.MonsterData = CType(e.Value, Monster.MonsterData)
             If m.Level Is Nothing Then
                 e.Value = m.ZhoonName.J_Name & "(Level: error! )"
             Else
@@ -161,7 +161,7 @@ Public Class frm_Map
         ' Only the boss and guard columns hold monsters. Here an unknown name is also marked
         ' orange.
         If (e.ColumnIndex = 0 Or e.ColumnIndex = 1) And TypeOf e.Value Is String Then
-            Dim m As Monster.B = Variablen.GetMonsterByMonsterName(e.Value)
+            Dim m As Monster.MonsterData = Variablen.GetMonsterByMonsterName(e.Value)
             If m Is Nothing Then
                 e.CellStyle.BackColor = Color.DarkOrange
                 e.FormattingApplied = True
@@ -175,8 +175,8 @@ Public Class frm_Map
                 e.FormattingApplied = True
             End If
         End If
-        If TypeOf e.Value Is Monster.B Then
-            Dim m As Monster.B = CType(e.Value, Monster.B)
+        If TypeOf e.Value Is Monster.MonsterData Then
+            Dim m As Monster.MonsterData = CType(e.Value, Monster.MonsterData)
             If m.Level Is Nothing Then
                 e.Value = m.ZhoonName.J_Name & "(Level: error!)"
             Else
@@ -191,14 +191,14 @@ Public Class frm_Map
     Private Sub dgv_MapMonster_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgv_MapMonster.DragEnter
         Dim ListItem As ListViewItem = e.Data.GetData(GetType(ListViewItem).FullName)
 
-        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.B Then
+        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.MonsterData Then
             e.Effect = DragDropEffects.Move
         End If
     End Sub
 
     Private Sub dgv_MapMonster_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgv_MapMonster.DragDrop
         Dim ListItem As ListViewItem = e.Data.GetData(GetType(ListViewItem).FullName)
-        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.B Then
+        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.MonsterData Then
             ' The screen mouse position is converted to grid coordinates. HitTest gives a row
             ' index of -1 when the pointer is outside all rows.
             Dim mouseloc As Point = dgv_MapMonster.PointToClient(Control.MousePosition)
@@ -221,7 +221,7 @@ Public Class frm_Map
     End Sub
     Private Sub dgv_MapBoss_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgv_MapBoss.DragDrop
         Dim ListItem As ListViewItem = e.Data.GetData(GetType(ListViewItem).FullName)
-        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.B Then
+        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.MonsterData Then
             Dim mouseloc As Point = dgv_MapBoss.PointToClient(Control.MousePosition)
             Dim loc As DataGridView.HitTestInfo
             loc = dgv_MapBoss.HitTest(mouseloc.X, mouseloc.Y)
@@ -248,7 +248,7 @@ Public Class frm_Map
     Private Sub dgv_MapBoss_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgv_MapBoss.DragOver
         Dim ListItem As ListViewItem = e.Data.GetData(GetType(ListViewItem).FullName)
 
-        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.B Then
+        If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.MonsterData Then
             Dim mouseloc As Point = dgv_MapBoss.PointToClient(Control.MousePosition)
             Dim loc As DataGridView.HitTestInfo
             loc = dgv_MapBoss.HitTest(mouseloc.X, mouseloc.Y)

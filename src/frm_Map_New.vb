@@ -1,14 +1,14 @@
 Public Class frm_Map_New
-    Public Property _CurrentMap As Map.a
+    Public Property _CurrentMap As Map.MapData
         Get
             Return MapControl1.CurrentMap
         End Get
-        Set(ByVal value As Map.a)
+        Set(ByVal value As Map.MapData)
             MapControl1.CurrentMap = value
         End Set
     End Property
 
-    Public Sub New(ByVal Map As Map.a)
+    Public Sub New(ByVal Map As Map.MapData)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()

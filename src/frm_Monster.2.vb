@@ -12,7 +12,7 @@ Partial Public Class frm_Monster
     ''' Controls must exist before mMonster is read into them, and Show comes last so the window
     ''' opens already filled.
     ''' </summary>
-    Public Sub New(ByVal Monster As Monster.Monster)
+    Public Sub New(ByVal Monster As Monster.MonsterData)
 
         InitializeComponent()
 
@@ -54,7 +54,7 @@ Partial Public Class frm_Monster
         Next
     End Sub
 
-    Public ReadOnly Property CurrentMonster As Monster.Monster
+    Public ReadOnly Property CurrentMonster As Monster.MonsterData
         Get
             Return mMonster
         End Get

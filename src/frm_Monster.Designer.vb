@@ -152,5 +152,5 @@ Partial Class frm_Monster
     Friend WithEvents tb_Monster_DropCount As System.Windows.Forms.TextBox
     Friend WithEvents cb_ShowImages As System.Windows.Forms.CheckBox
 
-    Private mMonster As Monster.b
+    Private mMonster As Monster.MonsterData
 End Class

@@ -1,6 +1,6 @@
 Public Class frm_Monster_New
-    Private _SelectedMonster As Monster.b
-    Public Sub New(ByVal Monster As Monster.b)
+    Private _SelectedMonster As Monster.MonsterData
+    Public Sub New(ByVal Monster As Monster.MonsterData)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()

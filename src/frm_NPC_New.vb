@@ -21,6 +21,10 @@ Public Class frm_NPC_New
         Show()
     End Sub
 
+    Private Sub frm_NPC_New_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        NpcControl1.SaveNPC()
+    End Sub
+
     Private Sub frm_Map_New_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Title is the file name without folders; NPC must not be Nothing.
         Text = IO.Path.GetFileName(_CurrentNPC.FileName)
