@@ -155,6 +155,20 @@ Exit_Funktion:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes a command with a pair of values, such as a minimum and a maximum. A missing second
+    ''' value is left out, and a missing first value is replaced by the second.
+    ''' </summary>
+    Public Shared Sub UpdateCommand(ByVal ReadLine As String, ByVal IniCode As String, ByVal ValueMin As Single?, ByVal ValueMax As Single?, ByRef NewItem As List(Of String), ByVal StructureObject As Type)
+        If ReadLine.StartsWith(IniCode) Then
+            If Not ValueMin.HasValue Then ValueMin = ValueMax : ValueMax = Nothing
+            If Not ValueMin.HasValue Then Exit Sub
+            NewItem.Add("//" + GetCommandName(IniCode, StructureObject))
+            NewItem.Add(IniCode & Chr(9) & Chr(9) & ValueMin & If(ValueMax.HasValue, Chr(32) & ValueMax, ""))
+            NewItem.Add("")
+        End If
+    End Sub
+
     Public Shared Sub UpdateCommand(ByVal ReadLine As String, ByVal IniCode As String, ByVal ValueMinMin As Single?, ByVal ValueMinMax As Single?, ByVal ValueMaxMin As Single?, ByVal ValueMaxMax As Single?, ByRef NewItem As List(Of String), ByVal StructureObject As Type)
         If ReadLine.StartsWith(IniCode) Then
             If Not ValueMinMin.HasValue And Not ValueMinMax.HasValue And Not ValueMaxMin.HasValue And Not ValueMaxMax.HasValue Then Exit Sub

@@ -213,8 +213,8 @@ Public Class Map
                         If CMDParse.GetValue(Zeile, "*ÃâÇö°£°Ý ", CMDParse.ValueType.AsNumber, Values, False) Then
                             ' An AsNumber value is converted into the nullable Single. A command
                             ' that is missing leaves the field Nothing.
-                            Back.AppearingIntervallMin = Values(0)
-                            If Values.Length > 1 Then Back.AppearingIntervallMax = Values(1)
+                            Back.AppearingIntervallMin = CSng(Values(0))
+                            If Values.Length > 1 Then Back.AppearingIntervallMax = CSng(Values(1))
                             If Values.Length > 2 Then Logfile.AddError(FileName, Back, LineIndex, Zeile, "Warning at <" & CMDParse.GetCommandName(Zeile, GetType(iniCodes)) & "> commant <" & Zeile & "> expected values 3, found values " & Values.Length, Logfile.ErrorType.Value_Warning)
                         Else
                             Logfile.AddError(FileName, Back, LineIndex, Zeile, "Parsing error", Logfile.ErrorType.Value_Error__)
@@ -230,7 +230,7 @@ Public Class Map
                                 If Not IsNumeric(Values(1)) Then
                                     Logfile.AddError(FileName, Back, LineIndex, Zeile, "Probability of Monster is not Numeric!", Logfile.ErrorType.Value_Warning)
                                 Else
-                                    ThisMonster.Probability = Values(1)
+                                    ThisMonster.Probability = CSng(Values(1))
                                 End If
                             End If
                             Back._rsMonster.Add(ThisMonster)
@@ -244,7 +244,7 @@ Public Class Map
                     If Zeile.Trim.StartsWith("*ÃâÇö¼ö ") Then
                         Dim Values(0) As Object
                         If CMDParse.GetValue(Zeile, "*ÃâÇö¼ö ", CMDParse.ValueType.AsNumber, Values, False) Then
-                            Back.OpenLimit = Values(0)
+                            Back.OpenLimit = CSng(Values(0))
                             If Values.Length > 1 Then
                                 Logfile.AddError(FileName, Back, LineIndex, Zeile, "Warning at <" & CMDParse.GetCommandName(Zeile, GetType(iniCodes)) & "> commant <" & Zeile & "> expected values 1, found values " & Values.Length, Logfile.ErrorType.Value_Warning)
                             End If
@@ -257,7 +257,7 @@ Public Class Map
                     If Zeile.Trim.StartsWith("*ÃÖ´ëµ¿½ÃÃâÇö¼ö ") Then
                         Dim Values(0) As Object
                         If CMDParse.GetValue(Zeile, "*ÃÖ´ëµ¿½ÃÃâÇö¼ö ", CMDParse.ValueType.AsNumber, Values, False) Then
-                            Back.LimitMax = Values(0)
+                            Back.LimitMax = CSng(Values(0))
                             If Values.Length > 1 Then
                                 Logfile.AddError(FileName, Back, LineIndex, Zeile, "Warning at <" & CMDParse.GetCommandName(Zeile, GetType(iniCodes)) & "> commant <" & Zeile & "> expected values 1, found values " & Values.Length, Logfile.ErrorType.Value_Warning)
                             End If

@@ -1357,7 +1357,7 @@ Public Class Monster
                 ThisCommand = "*Ãß°¡¾ÆÀÌÅÛ "
 
                 ' Written as "rate item", the same layout Parse splits on.
-                ThisStringValue = CStr(ThisMonster.FallItems_PlusRate) & " " & ThisMonster.FallItems_PlusItem
+                ThisStringValue = If(ThisMonster.FallItems_PlusRate.HasValue, ThisMonster.FallItems_PlusRate & " " & ThisMonster.FallItems_PlusItem, Nothing)
                 If TextLine.StartsWith(ThisCommand) Then CMDParse.UpdateCommand(TextLine, ThisCommand, ThisStringValue, False, NewTextFile, GetType(Monster_Commands))
 
                 ThisCommand = "*Á¶Á÷ "

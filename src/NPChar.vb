@@ -362,7 +362,7 @@ Public Class NPChar
                             ' from whatever GetValue leaves in it. A length above tMin logs a
                             ' warning, but the first value is still taken.
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.Level = Ret(0)
+                                RetVal.Level = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -403,7 +403,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.BlessCastleNPC = Ret(0)
+                                RetVal.BlessCastleNPC = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -465,7 +465,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.EventNPC = Ret(0)
+                                RetVal.EventNPC = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -573,13 +573,13 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.OpenCountFindWord = Ret(0)
+                                RetVal.OpenCountFindWord = CInt(Ret(0))
                                 ' The second number is optional. With one value
                                 ' OpenCountExitNumber keeps whatever it held before, which is
                                 ' Nothing on a fresh NPC. The warning only appears when more than
                                 ' two values are found.
                                 If Ret.Length > 1 Then
-                                    RetVal.OpenCountExitNumber = Ret(1)
+                                    RetVal.OpenCountExitNumber = CInt(Ret(1))
                                 End If
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
@@ -593,7 +593,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.PollingNpc = Ret(0)
+                                RetVal.PollingNpc = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -606,11 +606,11 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.QuestCode = Ret(0)
+                                RetVal.QuestCode = CInt(Ret(0))
                                 ' As with the open count, QuestParam is set only when a second
                                 ' value is present. Otherwise it keeps its earlier value.
                                 If Ret.Length > 1 Then
-                                    RetVal.QuestParam = Ret(1)
+                                    RetVal.QuestParam = CInt(Ret(1))
                                 End If
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
@@ -624,7 +624,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.SkillChangeJob = Ret(0)
+                                RetVal.SkillChangeJob = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -671,7 +671,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.StarPointNpc = Ret(0)
+                                RetVal.StarPointNpc = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -777,7 +777,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.TelePortNpc = Ret(0)
+                                RetVal.TelePortNpc = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -812,7 +812,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.WingQuestNpc = Ret(0)
+                                RetVal.WingQuestNpc = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
@@ -829,7 +829,7 @@ Public Class NPChar
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
                             If CMDParse.GetValue(Line, tParameter, CMDParse.ValueType.AsNumber, Ret, False) Then
-                                RetVal.WingQuestNpc = Ret(0)
+                                RetVal.WingQuestNpc = CInt(Ret(0))
                                 If Ret.Length > tMin Then
                                     Logfile.AddError(FileName, RetVal, ActualLine, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(NPChar.NPC_Commands)), Line, tMin, Ret.Length), Logfile.ErrorType.Value_Warning)
                                 End If
