@@ -67,20 +67,25 @@ Public Module Functions
     ''' Returns the sum of all rates.
     ''' </summary>
     Public Function FillDropList(ByVal Grid As DataGridView, ByVal Drops As List(Of Monster.DropItems), ByVal ShowImages As Boolean) As Double
+        ' Columns are sized once they are all there: Mono's grid fails sizing a column that the
+        ' new-row line has no cell for yet.
+        Dim SizeMode As DataGridViewAutoSizeColumnsMode = Grid.AutoSizeColumnsMode
+        Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         Grid.Rows.Clear()
         Grid.Columns.Clear()
         Dim GesamtDropRate As Double = Drops.Sum(Function(Drop) Drop.Rate)
+        Dim Share As New DataGridViewTextBoxColumn With {.Name = "Share", .HeaderText = "Share", .ReadOnly = True}
+        Share.DefaultCellStyle.Format = "0.00%"
         Grid.Columns.Add("Rate", "Rate")
-        Grid.Columns.Add("Share", "Share")
-        Grid.Columns("Share").ReadOnly = True
-        Grid.Columns("Share").DefaultCellStyle.Format = "0.00%"
+        Grid.Columns.Add(Share)
         For Index As Integer = 1 To If(Drops.Count = 0, 0, Drops.Max(Function(Drop) Drop.Items.Count))
             Grid.Columns.Add("Item" & Index, "Item " & Index)
         Next
         For Each Drop As Monster.DropItems In Drops
-            Dim Row As Integer = Grid.Rows.Add(Drop.Rate, If(GesamtDropRate = 0, 0, Drop.Rate / GesamtDropRate))
+            Dim Cells As New List(Of Object) From {Drop.Rate, If(GesamtDropRate = 0, 0, Drop.Rate / GesamtDropRate)}
+            Cells.AddRange(Drop.Items)
+            Dim Row As Integer = Grid.Rows.Add(Cells.ToArray)
             For Index As Integer = 0 To Drop.Items.Count - 1
-                Grid(Index + 2, Row).Value = Drop.Items(Index)
                 Dim Item As Items.Item = Variablen.GetItemByItemCode(Drop.Items(Index))
                 If ShowImages AndAlso Item IsNot Nothing AndAlso Item._Image IsNot Nothing Then
                     Grid(Index + 2, Row) = New DataGridViewImageCell With {.Value = Item._Image, .Tag = Drop.Items(Index)}
@@ -88,6 +93,7 @@ Public Module Functions
                 End If
             Next
         Next
+        Grid.AutoSizeColumnsMode = SizeMode
         Return GesamtDropRate
     End Function
 

@@ -97,6 +97,14 @@ Partial Public Class MapControl
         ' This runs before both writes so the text file and the map file see the values it sets on
         ' _Map.
         Call UpdateClassObject(Me, "_map_", _Map)
+        ' The monster and boss grids replace the map's lists, and the spawn points go to the .spp.
+        _Map._rsMonster = (From Row As DataGridViewRow In dgv_MapMonster.Rows Where Not Row.IsNewRow
+                           Select New Map.Actor With {.Monster = Row.Cells(0).Value, .Probability = If(IsNumeric(Row.Cells(1).Value), CSng(Row.Cells(1).Value), Nothing)}).ToList
+        _Map._AppearingBoss = (From Row As DataGridViewRow In dgv_MapBoss.Rows Where Not Row.IsNewRow
+                               Select New Map.Boss With {.BossMonster = Row.Cells(0).Value, .BossGuards = Row.Cells(1).Value,
+                                   .NumberOfBossGuards = If(IsNumeric(Row.Cells(2).Value), CInt(Row.Cells(2).Value), Nothing),
+                                   .BossAppearingHours = CStr(Row.Cells(3).Value).Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(Hour) CType(CInt(Hour), Integer?)).ToList}).ToList
+        SaveSpawnPoints()
 
         Map.UpdateMapTextFile(_Map)
 

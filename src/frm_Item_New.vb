@@ -20,4 +20,8 @@ Public Class frm_Item_New
         ' The title comes from the item's name, so myItem must not be Nothing.
         Text = _SelectedItem.ZhoonName.J_Name
     End Sub
+
+    Private Sub frm_Item_New_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ItemContol1.SaveItem()
+    End Sub
 End Class

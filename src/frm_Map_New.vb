@@ -24,4 +24,8 @@ Public Class frm_Map_New
         ' Title is the file name without folders.
         Text = IO.Path.GetFileName(_CurrentMap.FileName)
     End Sub
+
+    Private Sub frm_Map_New_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        MapControl1.SaveMap()
+    End Sub
 End Class

@@ -129,12 +129,14 @@ Public Class DataTests
     <Fact>
     Public Sub LogfileWritesOnlyWhatErrorLogLevelLetsThrough()
         Sample.Load()
+        Dim Before As String = Logfile.Pfad
         Logfile.Pfad = Path.Combine(Variablen.PathOfServer, "log.txt")
         Variablen.ErrorLogLevel = Logfile.ErrorType.Value_Error__ Or Logfile.ErrorType.Drop_Error___
         Dim Item As Items.Item = Items.Parse(New List(Of String), "x.txt")
         Logfile.AddError("x.txt", Item, 3, "*a 1", "kept", Logfile.ErrorType.Value_Error__)
         Logfile.AddError("x.txt", Item, 4, "*b 2", "dropped", Logfile.ErrorType.Command_Error)
         Dim Written As String = File.ReadAllText(Logfile.Pfad)
+        Logfile.Pfad = Before
         Assert.Contains("kept", Written)
         Assert.DoesNotContain("dropped", Written)
         Assert.Equal({"kept", "dropped"}, Item._IsCorrupt.ErrorMessage)
