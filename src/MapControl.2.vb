@@ -262,7 +262,7 @@ Partial Public Class MapControl
 
         ' Each record is offset_NPCLength bytes long. Every pass adds exactly one list item, so an
         ' item's index in lb_Map_NPC matches its record's position in _SpawnCharacters.
-        For offset As Integer = 0 To _Map._SpawnCharacters.Length - offset_NPCLength - 1 Step offset_NPCLength
+        For offset As Integer = 0 To _Map._SpawnCharacters.Length - offset_NPCLength Step offset_NPCLength
             Dim spc_NPC As New NPChar.NPC
             Dim temp(4) As Byte
             ' A record only counts as an NPC when its first Int32 equals the record length; any

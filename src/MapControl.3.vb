@@ -51,7 +51,7 @@ Partial Public Class MapControl
 
         ' Records are read in 12-byte steps: Int32 status, then X and Z as 24-bit values in 4-byte
         ' slots.
-        For i = 0 To _Map._SpawnPoints.Length - 1 - 12 Step 12
+        For i = 0 To _Map._SpawnPoints.Length - 12 Step 12
             count += 1
             Dim TempDatas(4) As Byte
             Dim Found As New SpawnPoint

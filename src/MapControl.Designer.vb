@@ -138,10 +138,10 @@ Partial Class MapControl
         'dgv_MapBoss
         '
         Me.dgv_MapBoss.AllowDrop = True
-        Me.dgv_MapBoss.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapBoss.BackgroundColor = System.Drawing.SystemColors.Control
         Me.dgv_MapBoss.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv_MapBoss.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgv_Col_BossName, Me.dgv_Col_BossGuards, Me.dgv_Col_NumberOfBossGuards, Me.dgv_Col_AppearingHours})
+        Me.dgv_MapBoss.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapBoss.Location = New System.Drawing.Point(6, 405)
         Me.dgv_MapBoss.Name = "dgv_MapBoss"
         Me.dgv_MapBoss.Size = New System.Drawing.Size(612, 131)
@@ -267,10 +267,10 @@ Partial Class MapControl
         'dgv_MapMonster
         '
         Me.dgv_MapMonster.AllowDrop = True
-        Me.dgv_MapMonster.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapMonster.BackgroundColor = System.Drawing.SystemColors.Control
         Me.dgv_MapMonster.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv_MapMonster.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgv_Col_MonsterName, Me.dgv_Col_MonsterProbaility})
+        Me.dgv_MapMonster.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapMonster.Location = New System.Drawing.Point(6, 96)
         Me.dgv_MapMonster.Name = "dgv_MapMonster"
         Me.dgv_MapMonster.Size = New System.Drawing.Size(612, 303)

@@ -172,4 +172,119 @@ Public Class WindowTests
         Assert.Single(Windows(Of frm_Monster_New))
     End Sub
 
+
+    <Fact>
+    Public Sub MonsterEditorShowsTheMonsterAndSavesChangedDrops()
+        Sample.Load()
+        Dim Window As New frm_Monster_New(Variablen.GetMonsterByMonsterName("hopy"))
+        Dim Editor As MonsterControl = Window.MonsterControl1
+        Assert.Equal("Hopy", Window.Text)
+        Assert.Equal("150", Editor.tb_Monster_Exp.Text)
+        Assert.Equal("Hopy", Editor.tb_Monster_ZhoonName.Text)
+        Assert.Equal({"Small", "Daemon", "True", "Day"}, {Editor.cb_Monster_SizeLevel.Text, Editor.cb_Monster_Type.Text, Editor.cb_Monster_State.Text, Editor.cb_Monster_ActiveHour.Text})
+        Assert.Equal("30.00%", Editor.dgv_DropList.Rows(0).Cells("Share").FormattedValue)
+        Assert.Equal("DA101", Editor.dgv_DropList.Rows(0).Cells(3).Value)
+        Assert.Equal({"Actor", "Boss guard"}, Editor.dgv_SpawnInMap.Rows.Cast(Of DataGridViewRow).Select(Function(Row) CStr(Row.Cells("SpawnType").Value)))
+        Assert.Contains("hopy", Editor.PriTaTorTextBox1.Text)
+
+        Editor.dgv_SpawnInMap.Rows(0).Selected = True
+        Raise(Editor.dgv_SpawnInMap, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Assert.Equal("field01.spm", Windows(Of frm_Map_New).Single.Text)
+
+        Editor.tb_Monster_Exp.Text = "999"
+        Editor.tb_Monster_Level.Text = "x"
+        Editor.dgv_DropList.Rows(1).Cells("Rate").Value = 20
+        Dim Shown As List(Of String) = Answering(DialogResult.Yes, Sub() Window.Close())
+        Assert.Equal("Save Monster hopy.inf ?", Shown(0))
+        Assert.Contains("must be of type number", Shown(1))
+        Dim Saved As Monster.MonsterData = Monster.Load(Path.Combine(Variablen.PathOfMonsters, "hopy.inf"))
+        Assert.Equal(999, Saved.Exp)
+        Assert.Equal(8, Saved.Level)
+        Assert.Equal({30, 20, 10}, Saved._FallItems.Select(Function(Drop) Drop.Rate))
+        Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfMonsters, "PriTaTor_Backup")))
+    End Sub
+
+    <Fact>
+    Public Sub MonsterEditorReloadsAndParsesEditedText()
+        Sample.Load()
+        Dim Window As New frm_Monster_New(Variablen.GetMonsterByMonsterName("bargon"))
+        Dim Editor As MonsterControl = Window.MonsterControl1
+        Editor.TC_Monster.SelectedTab = Editor.tp_TextFile
+        Editor.PriTaTorTextBox1.Text = Editor.PriTaTorTextBox1.Text.Replace(Monster.Monster_Commands.Exp & Chr(9) & "400", Monster.Monster_Commands.Exp & Chr(9) & "401")
+        Editor.TC_Monster.SelectedTab = Editor.tp_General
+        Assert.Equal("401", Editor.tb_Monster_Exp.Text)
+        Editor.ReleadToolStripMenuItem.PerformClick()
+        Assert.Equal("400", Editor.tb_Monster_Exp.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MapEditorShowsTheMapAndSavesItsGridsAndSpawnPoints()
+        Sample.Load()
+        Dim Field As Map.MapData = Variablen.DataTable_Map.Rows(0)("Object")
+        Dim Window As New frm_Map_New(Field)
+        Dim Editor As MapControl = Window.MapControl1
+        Assert.Equal("field01.spm", Window.Text)
+        Assert.Equal("40", Editor.tb_Map_LimitMax.Text)
+        Assert.Equal("hopy", Editor.dgv_MapMonster.Rows(0).Cells(0).Value)
+        Assert.Equal("10 14", Editor.dgv_MapBoss.Rows(0).Cells(3).Value)
+        Assert.Equal(512, Editor.Map_Image.Width)
+        Assert.Equal(200, Editor.lb_SpawnPoints.Items.Count)
+        Assert.IsType(Of MapControl.SpawnPoint)(Editor.lb_SpawnPoints.Items(0))
+        Assert.Equal("Merchant", DirectCast(Editor.lb_Map_NPC.Items(0), NPChar.NPC).szName)
+        Assert.Equal(100, Editor.lb_Map_NPC.Items.Count)
+
+        Raise(Editor.dgv_MapMonster, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetMonsterByMonsterName("bargon")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Editor.tb_Map_OpenLimit.Text = "7"
+        Editor.lb_SpawnPoints.Items(0) = New MapControl.SpawnPoint With {.Status = 1, .X = 1234, .Z = -55, .Index = 1}
+        Dim Shown As List(Of String) = Answering(DialogResult.Yes, Sub() Window.Close())
+        Assert.Equal("Save Map field01.spm ?", Shown(0))
+        Dim Saved As Map.MapData = Map.Parse(Path.Combine(Variablen.PathOfMaps, "field01.spm"))
+        Assert.Equal(7, Saved.OpenLimit)
+        Assert.Equal({"hopy", "bargon", "bargon"}, Saved._rsMonster.Select(Function(Actor) Actor.Monster))
+        Assert.Equal({10, 14}, Saved._AppearingBoss(0).BossAppearingHours.Select(Function(Hour) Hour.Value))
+        Assert.Equal(1234, Variablen.Convert24BitTo32Bit(Saved._SpawnPoints.Skip(4).Take(4).ToArray))
+    End Sub
+
+    <Fact>
+    Public Sub MapReferenceTabStoresTheReferenceAndDrawsThePoints()
+        Sample.Load()
+        Dim Settings As String = Path.Combine(Application.StartupPath, "PriTaTor_Settings.ini")
+        Dim Before As Byte() = File.ReadAllBytes(Settings)
+        Try
+            Dim Editor As MapControl = New frm_Map_New(Variablen.DataTable_Map.Rows(0)("Object")).MapControl1
+            Editor.tb_Image_ReferenceP1X.Text = "0" : Editor.tb_Image_ReferenceP1Y.Text = "0"
+            Editor.tb_Image_ReferenceP2X.Text = "512" : Editor.tb_Image_ReferenceP2Y.Text = "512"
+            Editor.tb_Map_ReferenceP1X.Text = "-5120" : Editor.tb_Map_ReferenceP1Z.Text = "-5120"
+            Editor.tb_Map_ReferenceP2X.Text = "5120" : Editor.tb_Map_ReferenceP2Z.Text = "5120"
+            Raise(Editor.btn_SaveReference, "OnClick", EventArgs.Empty)
+            Dim Again As MapControl = New frm_Map_New(Variablen.DataTable_Map.Rows(0)("Object")).MapControl1
+            Assert.Equal("5120", Again.tb_Map_ReferenceP2X.Text)
+            Raise(Again.pb_SpawnPoints, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 256, 256, 0))
+            Assert.StartsWith("Corrdinates: x:0 z:0", Again.lbl_SpawnCoordinaten.Text)
+        Finally
+            File.WriteAllBytes(Settings, Before)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NPCEditorShowsTheTextAndSavesAnEditOnYesOnly()
+        Sample.Load()
+        Dim File As String = Path.Combine(Variablen.PathOfNPC, "npc01.npc")
+        Dim Edit = Sub(Window As frm_NPC_New, Level As String)
+                       Window.NpcControl1.ptb_NPC_File.Text = Window.NpcControl1.ptb_NPC_File.Text.Replace(NPChar.NPC_Commands.Level & Chr(9) & "20", NPChar.NPC_Commands.Level & Chr(9) & Level)
+                   End Sub
+        Dim First As New frm_NPC_New(NPChar.Load(File))
+        Assert.Equal("npc01.npc", First.Text)
+        Assert.Contains("Merchant", First.NpcControl1.ptb_NPC_File.Text)
+        Edit(First, "31")
+        Assert.Single(Answering(DialogResult.No, Sub() First.Close()))
+        Assert.Equal(20, NPChar.Load(File).Level)
+
+        Dim Second As New frm_NPC_New(NPChar.Load(File))
+        Edit(Second, "30")
+        Assert.Equal({"Save NPC npc01.npc ?"}, Answering(DialogResult.Yes, Sub() Second.Close()))
+        Assert.Equal(30, NPChar.Load(File).Level)
+        Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfNPC, "PriTaTor_Backup")))
+    End Sub
+
 End Class
