@@ -287,4 +287,24 @@ Public Class WindowTests
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfNPC, "PriTaTor_Backup")))
     End Sub
 
+
+    <Fact>
+    Public Sub SpawnPointMenuClearsAndAddsPoints()
+        Sample.Load()
+        Dim Editor As MapControl = New frm_Map_New(Variablen.DataTable_Map.Rows(0)("Object")).MapControl1
+        Dim Menu As ContextMenu = Editor.lb_SpawnPoints.ContextMenu
+        Editor.lb_SpawnPoints.SelectedIndex = 0
+        Assert.Equal("Clear Point", Menu.MenuItems(0).Text)
+        Menu.MenuItems(0).PerformClick()
+        Assert.IsType(Of String)(Editor.lb_SpawnPoints.Items(0))
+        Editor.lb_SpawnPoints.SelectedIndex = 5
+        Assert.Equal("New Point", Menu.MenuItems(0).Text)
+        Editor.tb_SpawnPointX.Text = "ten"
+        Assert.Equal({"SpawnPoint X or SpawnPoint Z is not numeric!"}, Answering(DialogResult.OK, Sub() Menu.MenuItems(0).PerformClick()))
+        Editor.tb_SpawnPointX.Text = "10"
+        Editor.tb_SpawnPointZ.Text = "20"
+        Menu.MenuItems(0).PerformClick()
+        Assert.Equal(10, DirectCast(Editor.lb_SpawnPoints.Items(5), MapControl.SpawnPoint).X)
+    End Sub
+
 End Class
