@@ -86,8 +86,8 @@ Public Module Functions
             Cells.AddRange(Drop.Items)
             Dim Row As Integer = Grid.Rows.Add(Cells.ToArray)
             For Index As Integer = 0 To Drop.Items.Count - 1
-                Dim Item As Items.Item = Variablen.GetItemByItemCode(Drop.Items(Index))
-                If ShowImages AndAlso Item IsNot Nothing AndAlso Item._Image IsNot Nothing Then
+                Dim Item As Items.Item = If(ShowImages, Variablen.GetItemByItemCode(Drop.Items(Index)), Nothing)
+                If Item IsNot Nothing AndAlso Item._Image IsNot Nothing Then
                     Grid(Index + 2, Row) = New DataGridViewImageCell With {.Value = Item._Image, .Tag = Drop.Items(Index)}
                     Grid.Rows(Row).Height = Math.Max(Grid.Rows(Row).Height, Item._Image.Height)
                 End If

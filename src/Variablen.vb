@@ -526,7 +526,7 @@ Public Class Variablen
     ''' Builds a table's columns for the objects of RowType rather than updating a row. A second
     ''' call throws on the duplicate "ID" column. It always returns False.
     ''' </summary>
-    Public Shared Function UpdateMonsterDataRow(DataTable_Monster As DataTable, RowType As Type) As Boolean
+    Public Shared Function UpdateMonsterDataRow(Table As DataTable, RowType As Type) As Boolean
         UpdateMonsterDataRow = False
         Dim _index As Integer = 0
         Dim C As New DataColumn
@@ -537,14 +537,14 @@ Public Class Variablen
         C.ReadOnly = True
         C.Caption = "ID"
 
-        DataTable_Monster.Columns.Add(C)
+        Table.Columns.Add(C)
 
         C = New DataColumn
         C.DataType = RowType
         C.ReadOnly = True
         C.Caption = "Monster_Object"
         C.ColumnName = "Object"
-        DataTable_Monster.Columns.Add(C)
+        Table.Columns.Add(C)
 
         For Each v As Reflection.FieldInfo In RowType.GetFields
             Dim PropertyColumn As New DataColumn
@@ -561,7 +561,7 @@ Public Class Variablen
                     .DataType = v.FieldType
                 End If
             End With
-            DataTable_Monster.Columns.Add(PropertyColumn)
+            Table.Columns.Add(PropertyColumn)
         Next
 
         Return UpdateMonsterDataRow

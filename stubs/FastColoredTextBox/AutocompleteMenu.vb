@@ -66,11 +66,10 @@ Namespace FastColoredTextBoxNS
         Public Sub Choose()
             If List.SelectedItem Is Nothing Then Exit Sub
             Dim Word As String = CStr(List.SelectedItem)
-            List.Visible = False
             Target.Select(FragmentStart, Target.SelectionStart - FragmentStart)
             Target.SelectedText = Word
-            Target.Focus()
             List.Visible = False
+            Target.Focus()
         End Sub
 
         Private Sub DrawWord(sender As Object, e As DrawItemEventArgs)
