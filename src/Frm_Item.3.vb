@@ -131,7 +131,7 @@ Partial Public Class frm_Item
     End Sub
 
     Private Sub btn_Item_LogFile_Click(sender As Object, e As EventArgs)
-        Dim frmViewLog As New frm_ViewLog(mItem.IsCorrupt)
+        Dim frmViewLog As New frm_ViewLog(mItem._IsCorrupt)
         frmViewLog.Show()
         frmViewLog.Dispose()
     End Sub
@@ -237,6 +237,11 @@ Partial Public Class frm_Item
 
                                         If fld.FieldType.AssemblyQualifiedName.Contains("[System.Int64") Then
                                             Dim value As Int64? = tb.Text.GetValueOrNull(Of Int64)
+                                            fld.SetValue(mItem, value)
+                                            Handled = True
+                                        End If
+                                        If fld.FieldType.AssemblyQualifiedName.Contains("[System.Int32") Then
+                                            Dim value As Int32? = tb.Text.GetValueOrNull(Of Int32)
                                             fld.SetValue(mItem, value)
                                             Handled = True
                                         End If

@@ -16,6 +16,16 @@ Public Module Functions
     End Sub
 
     ''' <summary>
+    ''' Shows a list item by the name of the constant of Values (Monster_SizeLevel, Monster_Type)
+    ''' that holds it. If no field value matches, e.Value is left as it was.
+    ''' </summary>
+    Public Sub ShowValueName(ByVal Values As Type, ByVal e As ListControlConvertEventArgs)
+        For Each Field As System.Reflection.FieldInfo In Values.GetFields()
+            If e.ListItem.ToString = Field.GetValue(Values) Then e.Value = Field.Name
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Builds one column per public field of the error structure (ItemError, MonsterError,
     ''' MapError, NPCError) and one row per entry of ErrorMessage. Every field must be a list at
     ''' least as long as ErrorMessage. Row values are added in field order, so they line up with the

@@ -85,16 +85,11 @@ Partial Public Class MonsterControl
     End Sub
 
     Private Sub tb_Monster_Shadow_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs) Handles cb_Monster_SizeLevel.Format
-        ' If no field value matches, e.Value is left as it was.
-        For Each Field As System.Reflection.FieldInfo In GetType(Monster.Monster_SizeLevel).GetFields()
-            If e.ListItem.ToString = Field.GetValue(GetType(Monster.Monster_SizeLevel)) Then e.Value = Field.Name
-        Next
+        ShowValueName(GetType(Monster.Monster_SizeLevel), e)
     End Sub
 
     Private Sub tb_Monster_Type_Format(sender As Object, e As System.Windows.Forms.ListControlConvertEventArgs) Handles cb_Monster_Type.Format
-        For Each Field As System.Reflection.FieldInfo In GetType(Monster.Monster_Type).GetFields()
-            If e.ListItem.ToString = Field.GetValue(GetType(Monster.Monster_Type)) Then e.Value = Field.Name
-        Next
+        ShowValueName(GetType(Monster.Monster_Type), e)
     End Sub
 
     Private Sub tb_Monster_State_Format(sender As Object, e As ListControlConvertEventArgs) Handles cb_Monster_State.Format

@@ -57,6 +57,15 @@ Public Class Variablen
         End Get
     End Property
 
+    ''' <summary>
+    ''' The monster objects of DataTable_Monster, in a new list on every read.
+    ''' </summary>
+    Public Shared ReadOnly Property ListOfMonsters As List(Of Monster.MonsterData)
+        Get
+            Return DataTable_Monster.Rows.Cast(Of DataRow).Select(Function(Row) CType(Row("Object"), Monster.MonsterData)).ToList
+        End Get
+    End Property
+
     Public Shared ItemPartPath As String = "GameServer\OpenItem"
     Public Shared MonsterPartPath As String = "GameServer\Monster"
     Public Shared MapPartPath As String = "GameServer\Field"

@@ -31,10 +31,10 @@ Partial Class frm_Map
         Me.tb_Map_FileName = New System.Windows.Forms.TextBox()
         Me.tb_Map_AppearingIntervallMax = New System.Windows.Forms.TextBox()
         Me.Label36 = New System.Windows.Forms.Label()
-        Me.tb_Map_MaxSimultanEnemys = New System.Windows.Forms.TextBox()
+        Me.tb_Map_LimitMax = New System.Windows.Forms.TextBox()
         Me.tb_Map_AppearingIntervallMin = New System.Windows.Forms.TextBox()
         Me.Label97 = New System.Windows.Forms.Label()
-        Me.tb_Map_AppearingNumber = New System.Windows.Forms.TextBox()
+        Me.tb_Map_OpenLimit = New System.Windows.Forms.TextBox()
         Me.Label98 = New System.Windows.Forms.Label()
         Me.dgv_MapMonster = New System.Windows.Forms.DataGridView()
         Me.dgv_Col_MonsterName = CType(New System.Windows.Forms.DataGridViewTextBoxColumn(), System.Windows.Forms.DataGridViewTextBoxColumn)
@@ -80,10 +80,10 @@ Partial Class frm_Map
         Me.GroupBox22.Controls.Add(Me.tb_Map_FileName)
         Me.GroupBox22.Controls.Add(Me.tb_Map_AppearingIntervallMax)
         Me.GroupBox22.Controls.Add(Me.Label36)
-        Me.GroupBox22.Controls.Add(Me.tb_Map_MaxSimultanEnemys)
+        Me.GroupBox22.Controls.Add(Me.tb_Map_LimitMax)
         Me.GroupBox22.Controls.Add(Me.tb_Map_AppearingIntervallMin)
         Me.GroupBox22.Controls.Add(Me.Label97)
-        Me.GroupBox22.Controls.Add(Me.tb_Map_AppearingNumber)
+        Me.GroupBox22.Controls.Add(Me.tb_Map_OpenLimit)
         Me.GroupBox22.Controls.Add(Me.Label98)
         Me.GroupBox22.Location = New System.Drawing.Point(12, 25)
         Me.GroupBox22.Name = "GroupBox22"
@@ -124,12 +124,12 @@ Partial Class frm_Map
         Me.Label36.TabIndex = 50
         Me.Label36.Text = "MaxConcurrentSpawn:"
         '
-        'tb_Map_MaxSimultanEnemys
+        'tb_Map_LimitMax
         '
-        Me.tb_Map_MaxSimultanEnemys.Location = New System.Drawing.Point(126, 17)
-        Me.tb_Map_MaxSimultanEnemys.Name = "tb_Map_MaxSimultanEnemys"
-        Me.tb_Map_MaxSimultanEnemys.Size = New System.Drawing.Size(75, 20)
-        Me.tb_Map_MaxSimultanEnemys.TabIndex = 49
+        Me.tb_Map_LimitMax.Location = New System.Drawing.Point(126, 17)
+        Me.tb_Map_LimitMax.Name = "tb_Map_LimitMax"
+        Me.tb_Map_LimitMax.Size = New System.Drawing.Size(75, 20)
+        Me.tb_Map_LimitMax.TabIndex = 49
         '
         'tb_Map_AppearingIntervallMin
         '
@@ -147,12 +147,12 @@ Partial Class frm_Map
         Me.Label97.TabIndex = 52
         Me.Label97.Text = "SpawnInterval:"
         '
-        'tb_Map_AppearingNumber
+        'tb_Map_OpenLimit
         '
-        Me.tb_Map_AppearingNumber.Location = New System.Drawing.Point(269, 43)
-        Me.tb_Map_AppearingNumber.Name = "tb_Map_AppearingNumber"
-        Me.tb_Map_AppearingNumber.Size = New System.Drawing.Size(104, 20)
-        Me.tb_Map_AppearingNumber.TabIndex = 53
+        Me.tb_Map_OpenLimit.Location = New System.Drawing.Point(269, 43)
+        Me.tb_Map_OpenLimit.Name = "tb_Map_OpenLimit"
+        Me.tb_Map_OpenLimit.Size = New System.Drawing.Size(104, 20)
+        Me.tb_Map_OpenLimit.TabIndex = 53
         '
         'Label98
         '
@@ -166,10 +166,10 @@ Partial Class frm_Map
         'dgv_MapMonster
         '
         Me.dgv_MapMonster.AllowDrop = True
-        Me.dgv_MapMonster.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapMonster.BackgroundColor = System.Drawing.SystemColors.Control
         Me.dgv_MapMonster.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv_MapMonster.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgv_Col_MonsterName, Me.dgv_Col_MonsterProbaility})
+        Me.dgv_MapMonster.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapMonster.Location = New System.Drawing.Point(12, 115)
         Me.dgv_MapMonster.Name = "dgv_MapMonster"
         Me.dgv_MapMonster.Size = New System.Drawing.Size(379, 390)
@@ -190,10 +190,10 @@ Partial Class frm_Map
         'dgv_MapBoss
         '
         Me.dgv_MapBoss.AllowDrop = True
-        Me.dgv_MapBoss.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapBoss.BackgroundColor = System.Drawing.SystemColors.Control
         Me.dgv_MapBoss.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv_MapBoss.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgv_Col_BossName, Me.dgv_Col_BossGuards, Me.dgv_Col_NumberOfBossGuards, Me.dgv_Col_AppearingHours})
+        Me.dgv_MapBoss.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_MapBoss.Location = New System.Drawing.Point(12, 511)
         Me.dgv_MapBoss.Name = "dgv_MapBoss"
         Me.dgv_MapBoss.Size = New System.Drawing.Size(630, 147)
@@ -251,10 +251,10 @@ Partial Class frm_Map
     Friend WithEvents tb_Map_FileName As System.Windows.Forms.TextBox
     Friend WithEvents tb_Map_AppearingIntervallMax As System.Windows.Forms.TextBox
     Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents tb_Map_MaxSimultanEnemys As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Map_LimitMax As System.Windows.Forms.TextBox
     Friend WithEvents tb_Map_AppearingIntervallMin As System.Windows.Forms.TextBox
     Friend WithEvents Label97 As System.Windows.Forms.Label
-    Friend WithEvents tb_Map_AppearingNumber As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Map_OpenLimit As System.Windows.Forms.TextBox
     Friend WithEvents Label98 As System.Windows.Forms.Label
     Friend WithEvents dgv_MapMonster As System.Windows.Forms.DataGridView
     Friend WithEvents dgv_Col_MonsterName As System.Windows.Forms.DataGridViewTextBoxColumn

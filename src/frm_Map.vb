@@ -24,7 +24,7 @@ Public Class frm_Map
 
             Subitem.Text = Monster.ZhoonName.J_Name
             Subitem.SubItems.Add(Monster.Level)
-            Subitem.SubItems.Add(Monster.Experience)
+            Subitem.SubItems.Add(Monster.Exp)
 
 
             Subitem.Tag = Monster
@@ -76,9 +76,10 @@ Public Class frm_Map
 
                 ' The fields listed here are shown in the grids or have no text box. Any other
                 ' field without a matching text box is reported in a message box and in the log.
-                If Not (MapField.Name = "FileName" Or MapField.Name = "IsCorrupt" _
-                    Or MapField.Name = "FullTextFile" Or MapField.Name = "Boss" Or MapField.Name = "BossAppearingHours" _
-                    Or MapField.Name = "BossGuards" Or MapField.Name = "NumberOfBossGuards" Or MapField.Name = "Monster") Then
+                If Not (MapField.Name = "FileName" Or MapField.Name = "_IsCorrupt" _
+                    Or MapField.Name = "_FullTextFile" Or MapField.Name = "_AppearingBoss" Or MapField.Name = "BossAppearingHours" _
+                    Or MapField.Name = "BossGuards" Or MapField.Name = "NumberOfBossGuards" Or MapField.Name = "_rsMonster" _
+                    Or MapField.Name = "_SpawnPoints" Or MapField.Name = "_SpawnCharacters" Or MapField.Name = "SpawnPointFileName" Or MapField.Name = "SpawnCharacterFileName") Then
                     If Not Found Then
                         Dim MyTextTmp As String = "kein wert"
                         If Not Equals(MapField.GetValue(mMap), Nothing) Then
@@ -92,7 +93,7 @@ Public Class frm_Map
             Next
 
             dgv_MapMonster.Rows.Clear()
-            For Each Monster In .Monster
+            For Each Monster In ._rsMonster
                 Dim tmpList As New List(Of Object)
                 tmpList.Add(Monster.Monster)
                 tmpList.Add(Monster.Probability)
@@ -102,7 +103,7 @@ Public Class frm_Map
             Next
 
             dgv_MapBoss.Rows.Clear()
-            For Each Monster In .Boss
+            For Each Monster In ._AppearingBoss
                 Dim tmpList As New List(Of Object)
                 tmpList.Add(Monster.BossMonster)
                 tmpList.Add(Monster.BossGuards)
@@ -110,7 +111,7 @@ Public Class frm_Map
                 ' Hours are joined with single spaces. For example, hours 3 and 12 give "3 12",
                 ' and an empty list gives "".
                 Dim tmpStr = ""
-                For Each Hour In Monster.BossAppearingHours
+                For Each Hour As Integer? In Monster.BossAppearingHours
                     Dim zahl As String = Hour
                     tmpStr &= zahl & " "
                 Next
@@ -138,7 +139,7 @@ Public Class frm_Map
             If m Is Nothing Then
                 Exit Sub
             End If
-            If m.MapName IsNot Nothing Then
+            If m.szName IsNot Nothing Then
                 dgv_MapMonster.Item(e.ColumnIndex, e.RowIndex).Value = m
             Else
                 dgv_MapMonster.Item(e.ColumnIndex, e.RowIndex).ToolTipText = "Monster doesnt exist!"
@@ -167,7 +168,7 @@ Public Class frm_Map
                 e.FormattingApplied = True
                 Exit Sub
             End If
-            If m.MapName IsNot Nothing Then
+            If m.szName IsNot Nothing Then
                 dgv_MapBoss.Item(e.ColumnIndex, e.RowIndex).Value = m
             Else
                 dgv_MapBoss.Item(e.ColumnIndex, e.RowIndex).ToolTipText = "Monster doesnt exist!"

@@ -5,7 +5,7 @@ Partial Public Class frm_Monster
     Dim GesamtDropRate As Double = 0.0
     Dim BiggestHeight As Integer = 0
     Dim BiggestWidth As Integer = 0
-    Dim CompareMonster As New Dictionary(Of Object, Object)
+    Dim CompareMonster As New Dictionary(Of Control, Object)
     Dim CellChanged As Boolean = False
 
     ''' <summary>
@@ -25,14 +25,16 @@ Partial Public Class frm_Monster
 
     Private Sub Initialisierung()
         FillCOB()
-        ZeigeMonster()
+        ZeigeMonster(mMonster, Me, "tb_Monster_", CompareMonster)
+        GesamtDropRate = FillDropList(dgv_DropList, mMonster._FallItems, cb_ShowImages.Checked)
+        CellChanged = False
 
-        WriteErrorLogToTable(mMonster.IsCorrupt)
+        WriteErrorLogToTable(dgw_Log, mMonster._IsCorrupt)
         ' Cleared first so the raw text is never appended twice.
         Me.tb_MonsterFile.Clear()
 
         ' Every line, the last included, gets a CRLF after it, so the box ends on an empty line.
-        For Each mStr As String In mMonster.FullTextFile
+        For Each mStr As String In mMonster._FullTextFile
             Me.tb_MonsterFile.AppendText(mStr & vbCrLf)
         Next
     End Sub
@@ -43,8 +45,8 @@ Partial Public Class frm_Monster
 
         ' Every public field of Monster_Shadow becomes one choice, so a field added there appears
         ' here. GetFields does not promise declaration order.
-        For Each FieldD As System.Reflection.FieldInfo In GetType(Monster.Monster_Shadow).GetFields
-            tb_Monster_Shadow.Items.Add(FieldD.GetValue(GetType(Monster.Monster_Shadow)))
+        For Each FieldD As System.Reflection.FieldInfo In GetType(Monster.Monster_SizeLevel).GetFields
+            tb_Monster_Shadow.Items.Add(FieldD.GetValue(GetType(Monster.Monster_SizeLevel)))
         Next
 
         tb_Monster_Type.Items.Clear()

@@ -1,0 +1,77 @@
+Imports System.Reflection
+''' <summary>
+''' The older windows frm_Item, frm_Monster and frm_Map, constructed as their callers do.
+''' </summary>
+Public Class OlderWindowTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub OlderItemWindowShowsTheItemOpensItsDroppersAndWritesBackOnClosing()
+        Sample.Load()
+        Dim Sword As Items.Item = Variablen.GetItemByItemCode("WA101")
+        Dim Window As New frm_Item(Sword)
+        Assert.Equal("WA101", Window.tb_Item_Code.Text)
+        Assert.Equal("Short Sword", Window.tb_Item_EnglishName.Text)
+        Window.tb_Item_ColorGlowRed.Text = "255"
+        Assert.Equal(255, DirectCast(Window.pb_GlowColor.Image, Bitmap).GetPixel(1, 1).R)
+        Assert.Equal("1:6.67", Window.dgw_DropInformation.Rows(0).Cells("Drop_Chance").FormattedValue)
+        Raise(Window.dgw_DropInformation, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+        Assert.Equal("8", Windows(Of frm_Monster).Single.tb_Monster_Level.Text)
+
+        Window.tb_Item_EnglishName.Text = "Old Sword"
+        Assert.Equal({"Save Item WA101.txt ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal("Old Sword", Sword.EnglishName)
+    End Sub
+
+    <Fact>
+    Public Sub OlderMonsterWindowShowsTheMonsterItsTextAndLogAndAsksOnClosing()
+        Sample.Load()
+        Dim Hopy As Monster.MonsterData = Variablen.GetMonsterByMonsterName("hopy")
+        Dim Window As New frm_Monster(Hopy)
+        Assert.Equal("8", Window.tb_Monster_Level.Text)
+        Assert.Equal("Hopy", Window.tb_Monster_ZhoonName.Text)
+        Assert.Contains("Small", Window.tb_Monster_Shadow.Items.Cast(Of Object).Select(Function(Item) Window.tb_Monster_Shadow.GetItemText(Item)))
+        Assert.Contains("Daemon", Window.tb_Monster_Type.Items.Cast(Of Object).Select(Function(Item) Window.tb_Monster_Type.GetItemText(Item)))
+        Assert.Equal(3, Window.dgv_DropList.Rows.Cast(Of DataGridViewRow).Count(Function(Row) Not Row.IsNewRow))
+        Assert.Equal(0, Window.dgw_Log.Rows.Count)
+
+        Window.tb_MonsterFile.Select(0, 0)
+        Raise(Window.tb_MonsterFile, "OnClick", EventArgs.Empty)
+        ' Mono's TextBox counts the caret's line one off, so only the form of the status is checked.
+        Assert.Matches("^X:-?\d+ Y:\d+ Command: \w+", Window.lbl_Status.Text)
+
+        Window.ANSIOEMKoreanUnifiedHangulCodeToolStripMenuItem.PerformClick()
+        Assert.Contains("*레벨", Window.tb_MonsterFile.Text)
+        Window.ANSILatin1WesternEuropeanWindowsToolStripMenuItem.PerformClick()
+        Assert.Contains(Monster.Monster_Commands.Level, Window.tb_MonsterFile.Text)
+
+        Raise(Window.dgv_DropList, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetItemByItemCode("OS101")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Window.tb_Monster_Level.Text = "9"
+        Assert.Equal({"Save Monster hopy.inf ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal(9, Hopy.Level)
+        Assert.Equal({"OS101"}, Hopy._FallItems.Last.Items)
+    End Sub
+
+    <Fact>
+    Public Sub OlderMapWindowListsSortsAndTakesMonstersAndAsksOnClosing()
+        Sample.Load()
+        Dim Window As New frm_Map(Variablen.DataTable_Map.Rows(0)("Object"))
+        Assert.Equal("40", Window.tb_Map_LimitMax.Text)
+        Assert.Equal("Hopy(Level: 8)", Window.dgv_MapMonster.Rows(0).Cells(0).FormattedValue)
+        Assert.Equal("10 14", Window.dgv_MapBoss.Rows(0).Cells(3).Value)
+        Dim Names = Function() Window.lv_Map_Monster.Items.Cast(Of ListViewItem).Select(Function(Item) Item.Text).ToList
+        Assert.Equal({"Hopy", "Bargon"}, Names())
+        Raise(Window.lv_Map_Monster, "OnColumnClick", New ColumnClickEventArgs(1))
+        Assert.Equal({"Bargon", "Hopy"}, Names())
+
+        Dim Rows As Integer = Window.dgv_MapMonster.Rows.Count
+        Raise(Window.dgv_MapMonster, "OnDragDrop", New DragEventArgs(New DataObject(GetType(ListViewItem).FullName, Window.lv_Map_Monster.Items(0)), 0, -1000, -1000, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Equal(Rows + 1, Window.dgv_MapMonster.Rows.Count)
+        Assert.Single(Answering(DialogResult.No, Sub() Window.Close()))
+    End Sub
+
+End Class
