@@ -5,6 +5,8 @@ Partial Public Class ItemContol
 #Region "Private"
     Private CompareItem As New Dictionary(Of Control, Object)
     Private OldTextFile As String = ""
+    ''' <summary>True once text edited in the File tab was parsed into the item, so closing offers to save it.</summary>
+    Private TextEdited As Boolean
 
 
 #End Region

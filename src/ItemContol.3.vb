@@ -192,7 +192,7 @@ Partial Public Class ItemContol
         Items.SaveItemFile(_SelectedItem, True, Nothing)
     End Sub
     Public Sub SaveItem()
-        If AnyChanced(CompareItem) Then
+        If AnyChanced(CompareItem) OrElse TextEdited Then
             ' While the dialog is open, focus returning to the panel would raise Enter and reload
             ' the item through Initialize.
             RemoveHandler Me.Enter, AddressOf frm_Item_Enter
@@ -222,9 +222,10 @@ Partial Public Class ItemContol
         Dim mList As New List(Of String)
         mList.AddRange(ptb_Item_File.Lines)
         ' The parsed item replaces the current one, so unsaved edits made in the boxes are
-        ' dropped.
-        _SelectedItem = Items.Parse(mList, _SelectedItem.FileName)
+        ' dropped. The full path lets the parse find the linked name file beside the item.
+        _SelectedItem = Items.Parse(mList, IO.Path.Combine(Variablen.PathOfItems, _SelectedItem.FileName))
         CurrentItem = _SelectedItem
+        TextEdited = True
     End Sub
 
 End Class

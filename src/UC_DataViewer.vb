@@ -366,8 +366,9 @@ Public Class UC_DataViewer
         Me.ts_Open.Tag = Data
         Me.ts_SaveAs.Tag = Data
 
-        ' A menu item has one owner at a time, so adding these shared items to the new menu takes
-        ' them out of the previous row's menu.
+        ' The shared items are taken out of the previous row's menu first: Mono, unlike Windows,
+        ' leaves an item added to a second menu in the first, where closing hides it.
+        If ts_Open.Owner IsNot Nothing Then ts_Open.Owner.Items.Clear()
         CMS.Items.Add(ts_Open)
         CMS.Items.Add(ts_SaveAs)
 

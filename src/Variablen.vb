@@ -123,7 +123,8 @@ Public Class Variablen
                 AlreadyAdded = True
                 GetAllMonstersCanDropItem.Add(Monster, "dwEvnetItem")
             End If
-            If Monster.FallItems_PlusItem = ItemCode Then
+            If Not AlreadyAdded AndAlso Monster.FallItems_PlusItem = ItemCode Then
+                AlreadyAdded = True
                 GetAllMonstersCanDropItem.Add(Monster, "FallItems_Plus")
             End If
             For Each DropItem In Monster._FallItems

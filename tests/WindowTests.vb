@@ -73,11 +73,17 @@ Public Class WindowTests
         Raise(Grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
         Assert.Equal("Hopy", Windows(Of frm_Monster_New).Single.Text)
 
-        Search.cb_Search_Object.SelectedIndex = 3
+        Search.cb_Search_Object.SelectedIndex = 1
         Raise(Grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, Right()))
-        Dim Open As ToolStripMenuItem = Field(Of ToolStripMenuItem)(Search.UC_DataViewer1, "ts_Open")
-        Open.PerformClick()
-        Assert.Equal("npc01.npc", Windows(Of frm_NPC_New).Single.Text)
+        Pump(300)
+        Grid.Rows(0).ContextMenuStrip.Close()
+        Pump(300)
+        Raise(Grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(0, 2, 0, 0, Right()))
+        Pump(300)
+        Dim Menu As ContextMenuStrip = Grid.Rows(2).ContextMenuStrip
+        Assert.Equal({"Open", "Save as"}, Menu.Items.Cast(Of ToolStripItem).Where(Function(Item) Item.Visible).Select(Function(Item) Item.Text))
+        Menu.Items(0).PerformClick()
+        Assert.Equal(Grid.Rows(2).Cells("Object").Value.ZhoonName.J_Name, Windows(Of frm_Item_New).Single.Text)
     End Sub
 
     <Fact>
@@ -85,8 +91,8 @@ Public Class WindowTests
         Dim Host As New Form
         Dim Box As New PriTaTorTextBox With {.T = GetType(Items.iniCodes)}
         Host.Controls.Add(Box)
-        Host.Show()
         Box.Text = "//note" & vbLf & Items.iniCodes.Level & "12" & vbLf & "*Unknown 3" & vbLf
+        Host.Show()
         Dim Rich As RichTextBox = Box.TB_Object
         Dim ColourAt = Function(Index As Integer) As Integer
                            Rich.Select(Index, 1)
@@ -154,20 +160,35 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ItemEditorParsesEditedTextAndTakesADroppedItem()
+    Public Sub ItemEditorParsesEditedTextAndSavesItOnClosing()
         Sample.Load()
         Dim Window As New frm_Item_New(Variablen.GetItemByItemCode("WA101"))
         Dim Editor As ItemContol = Window.ItemContol1
+        Editor.TabControl1.SelectedTab = Editor.tb_File
         Editor.ptb_Item_File.Text = Editor.ptb_Item_File.Text.Replace(Items.iniCodes.Level & Chr(9) & "12", Items.iniCodes.Level & Chr(9) & "44")
         Editor.TabControl1.SelectedTab = Editor.TP_General
-        Editor.TabControl1.SelectedTab = Editor.tb_File
         Assert.Equal("44", Editor.tb_Item_Level.Text)
+        Assert.Equal("Short Sword", Editor.tb_Item_ZhoonName.Text)
+        Assert.Equal({"Save Item WA101.txt ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Dim Saved As Items.Item = New Items().Load(Path.Combine(Variablen.PathOfItems, "WA101.txt"))
+        Assert.Equal(44, Saved.Level)
+        Assert.Equal("Short Sword", Saved.ZhoonName.J_Name)
+    End Sub
 
+    <Fact>
+    Public Sub ItemEditorTakesADroppedItemAndListsEachDroppingMonsterOnce()
+        Sample.Load()
+        Dim Hopy As Monster.MonsterData = Variablen.GetMonsterByMonsterName("hopy")
+        Hopy.dwEvnetItem = "DA101"
+        Hopy.FallItems_PlusItem = "DA101"
+        Variablen.GetMonsterByMonsterName("bargon").FallItems_PlusItem = "DA101"
+        Dim Window As New frm_Item_New(Variablen.GetItemByItemCode("WA101"))
+        Dim Editor As ItemContol = Window.ItemContol1
         Raise(Editor, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetItemByItemCode("OS101")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Assert.Equal("OS101", Editor.tb_Item_Code.Text)
         Assert.True(Editor.dgw_Log.Rows.Count > 0)
-        Dim Monster As DataGridViewRow = Nothing
         Raise(Editor, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetItemByItemCode("DA101")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Assert.Equal(2, Editor.dgw_DropInformation.Rows.Count)
         Raise(Editor.dgw_DropInformation, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
         Assert.Single(Windows(Of frm_Monster_New))
     End Sub

@@ -38,6 +38,12 @@ Namespace FastColoredTextBoxNS
             End Try
         End Sub
 
+        ''' <summary>Colours the text again once the window exists: formatting set before is dropped under Mono.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If TextLength > 0 Then OnTextChanged(EventArgs.Empty)
+        End Sub
+
         ''' <summary>Colours Length characters from Start, keeping the caret where it was.</summary>
         Friend Sub Colour(Start As Integer, Length As Integer, Fore As Color, FontStyle As FontStyle)
             Dim OldStart As Integer = SelectionStart, OldLength As Integer = SelectionLength
