@@ -80,7 +80,7 @@ Partial Public Class MonsterControl
         AddHandler Me.Enter, AddressOf frm_Item_Enter
     End Sub
 
-    Private Sub frm_Item_Enter(sender As Object, e As EventArgs) Handles Me.Enter
+    Private Sub frm_Item_Enter(sender As Object, e As EventArgs)
         InitialisizeMonster()
     End Sub
 
@@ -135,6 +135,9 @@ Partial Public Class MonsterControl
             ListOfMonster.AddRange(PriTaTorTextBox1.Lines)
             _SelectedMonster = Monster.Parse(ListOfMonster, _SelectedMonster.FileName)
             CurrentMonster = _SelectedMonster
+            ' Showing the parsed monster clears CellChanged; setting it again makes closing offer
+            ' to save the edited text, whose drops the grid now holds.
+            CellChanged = True
         End If
     End Sub
 

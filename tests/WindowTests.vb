@@ -226,7 +226,25 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub MonsterEditorReloadsAndParsesEditedText()
+    Public Sub MonsterEditorTakesADropRateTypedIntoTheGrid()
+        Sample.Load()
+        Dim Window As New frm_Monster_New(Variablen.GetMonsterByMonsterName("hopy"))
+        Dim Grid As DataGridView = Window.MonsterControl1.dgv_DropList
+        Window.MonsterControl1.TC_Monster.SelectedTab = Window.MonsterControl1.tp_Items
+        Pump(200)
+        Grid.Focus()
+        Grid.CurrentCell = Grid.Rows(1).Cells("Rate")
+        Pump(200)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "25"
+        Raise(Grid, "ProcessDialogKey", Keys.Enter)
+        Pump(200)
+        Assert.Equal({"Save Monster hopy.inf ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal({30, 25, 10}, Monster.Load(Path.Combine(Variablen.PathOfMonsters, "hopy.inf"))._FallItems.Select(Function(Drop) Drop.Rate))
+    End Sub
+
+    <Fact>
+    Public Sub MonsterEditorReloadsAndSavesEditedText()
         Sample.Load()
         Dim Window As New frm_Monster_New(Variablen.GetMonsterByMonsterName("bargon"))
         Dim Editor As MonsterControl = Window.MonsterControl1
@@ -236,6 +254,12 @@ Public Class WindowTests
         Assert.Equal("401", Editor.tb_Monster_Exp.Text)
         Editor.ReleadToolStripMenuItem.PerformClick()
         Assert.Equal("400", Editor.tb_Monster_Exp.Text)
+
+        Editor.TC_Monster.SelectedTab = Editor.tp_TextFile
+        Editor.PriTaTorTextBox1.Text = Editor.PriTaTorTextBox1.Text.Replace(Monster.Monster_Commands.Exp & Chr(9) & "400", Monster.Monster_Commands.Exp & Chr(9) & "402")
+        Editor.TC_Monster.SelectedTab = Editor.tp_General
+        Assert.Equal({"Save Monster bargon.inf ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal(402, Monster.Load(Path.Combine(Variablen.PathOfMonsters, "bargon.inf")).Exp)
     End Sub
 
     <Fact>
