@@ -145,20 +145,20 @@ Partial Public Class MapControl
 
         'Setup Boss/Monsters
         dgv_Col_MonsterName.DataSource = Variablen.DataTable_Monster
-        ' The cell value is the monster's szName, and _DisplayName is only what the list shows.
-        ' All three columns use the same monster table.
+        ' The cell value is the monster's szName, and the list shows it too: Mono's combo cell
+        ' takes the shown text as the value. All three columns use the same monster table.
         dgv_Col_MonsterName.ValueMember = "szName"
-        dgv_Col_MonsterName.DisplayMember = "_DisplayName"
+        dgv_Col_MonsterName.DisplayMember = "szName"
         dgv_Col_MonsterName.ValueType = GetType(Monster.MonsterData)
 
         dgv_Col_BossName.DataSource = Variablen.DataTable_Monster
         dgv_Col_BossName.ValueMember = "szName"
-        dgv_Col_BossName.DisplayMember = "_DisplayName"
+        dgv_Col_BossName.DisplayMember = "szName"
         dgv_Col_BossName.ValueType = GetType(Monster.MonsterData)
 
         dgv_Col_BossGuards.DataSource = Variablen.DataTable_Monster
         dgv_Col_BossGuards.ValueMember = "szName"
-        dgv_Col_BossGuards.DisplayMember = "_DisplayName"
+        dgv_Col_BossGuards.DisplayMember = "szName"
         dgv_Col_BossGuards.ValueType = GetType(Monster.MonsterData)
 
         'Spawn/NPC MENUS
@@ -254,6 +254,8 @@ Partial Public Class MapControl
 
         DrawAllSpawns(-1)
         DrawAllNPCs()
+        ' Filling the grids raises CellValueChanged, but the map as loaded is no change.
+        MapIsDirty = False
 
     End Sub
 

@@ -39,6 +39,8 @@ Partial Public Class MapControl
 
         Try
             System.IO.File.WriteAllBytes(System.IO.Path.Combine(Variablen.PathOfMaps, _Map.SpawnPointFileName), datas)
+            ' The map then holds what was written, for the next save and the next opening.
+            _Map._SpawnPoints = datas
         Catch ex As Exception
             Logfile.Write(String.Format("Error saving File {0} Message: {1}", System.IO.Path.Combine(Variablen.MapPartPath, _Map.SpawnPointFileName), ex.Message), Logfile.Priority.Exception, ex)
             MessageBox.Show("Error saving File " & _Map.SpawnPointFileName, "Saving .spp File", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -129,8 +131,18 @@ Partial Public Class MapControl
 
     End Sub
 
-    Private Sub dgv_MapMonster_CurrentCellDirtyStateChanged(sender As Object, e As System.EventArgs) Handles dgv_MapMonster.CurrentCellDirtyStateChanged
-        ' Any cell edit marks the map as changed so SaveMap asks before saving.
+    ''' <summary>
+    ''' A monster cell's list starts on the cell's monster, which Mono's combo cell does not do by
+    ''' itself: it would start on the first monster and put that into a cell that is only clicked.
+    ''' </summary>
+    Private Sub MonsterCell_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgv_MapMonster.EditingControlShowing, dgv_MapBoss.EditingControlShowing
+        Dim Monster As Object = CType(sender, DataGridView).CurrentCell.Value
+        If TypeOf e.Control Is ComboBox AndAlso Monster IsNot Nothing Then CType(e.Control, ComboBox).SelectedValue = Monster
+    End Sub
+
+    Private Sub dgv_MapMonster_CurrentCellDirtyStateChanged(sender As Object, e As System.EventArgs) Handles dgv_MapMonster.CurrentCellDirtyStateChanged, dgv_MapMonster.CellValueChanged, dgv_MapBoss.CellValueChanged
+        ' Any cell edit marks the map as changed so SaveMap asks before saving. Mono's grid raises
+        ' only CellValueChanged.
         MapIsDirty = True
     End Sub
 #End Region

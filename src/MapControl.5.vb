@@ -72,6 +72,7 @@ Partial Public Class MapControl
                     ' IndexOf matches by value, so when two identical entries exist the first one
                     ' is replaced.
                     lb_SpawnPoints.Items(lb_SpawnPoints.Items.IndexOf(lb_SpawnPoints.SelectedItem)) = selSpawn
+                    MapIsDirty = True
                     DrawSpawn(selSpawn.X, selSpawn.Z, Color.Green, pb_SpawnPoints)
                 End If
             End If
@@ -81,8 +82,7 @@ Partial Public Class MapControl
 #End Region
 
     ''' <summary>
-    ''' The default of -1 skips nothing, because Index is always set from a list position of 0 or
-    ''' more.
+    ''' The default of -1 skips nothing, because Index is always a slot number of 1 or more.
     ''' </summary>
     Private Sub DrawAllSpawns(Optional ByVal SkipSpawnPointIndex As Int32 = -1)
         Dim sp As SpawnPoint
@@ -135,7 +135,8 @@ Partial Public Class MapControl
         If selsp >= 0 Then
             ' The slot is overwritten, not removed, so later entries keep their positions and
             ' their Index stays in line with the list.
-            lb_SpawnPoints.Items(selsp) = Me(selsp)
+            lb_SpawnPoints.Items(selsp) = Me(selsp + 1)
+            MapIsDirty = True
         End If
         DrawAllSpawns()
     End Sub
@@ -149,12 +150,13 @@ Partial Public Class MapControl
         If selsp >= 0 Then
             If IsNumeric(tb_SpawnPointX.Text) And IsNumeric(tb_SpawnPointZ.Text) Then
                 sp = New SpawnPoint
-                ' Index records the list slot, which DrawAllSpawns uses for skipping.
-                sp.Index = selsp
+                ' Index records the 1-based slot, as FillSpawnPoints numbers them.
+                sp.Index = selsp + 1
                 sp.Status = 1
                 sp.X = CInt(tb_SpawnPointX.Text)
                 sp.Z = CInt(tb_SpawnPointZ.Text)
                 lb_SpawnPoints.Items(selsp) = sp
+                MapIsDirty = True
                 DrawAllSpawns()
             Else
                 MessageBox.Show("SpawnPoint X or SpawnPoint Z is not numeric!", "New SpawnPoint", MessageBoxButtons.OK, MessageBoxIcon.Information)

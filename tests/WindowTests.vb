@@ -334,14 +334,33 @@ Public Class WindowTests
 
 
     <Fact>
-    Public Sub SpawnPointMenuClearsAndAddsPoints()
+    Public Sub MapEditorMonsterCellsKeepOrTakeTheMonstersName()
         Sample.Load()
-        Dim Editor As MapControl = New frm_Map_New(Variablen.DataTable_Map.Rows(0)("Object")).MapControl1
+        Dim Window As New frm_Map_New(Variablen.DataTable_Map.Rows(0)("Object"))
+        Dim Grid As DataGridView = Window.MapControl1.dgv_MapMonster
+        Dim Choose = Sub(Row As Integer, Name As String)
+                         Grid.CurrentCell = Grid.Rows(Row).Cells(0)
+                         Grid.BeginEdit(True)
+                         If Name IsNot Nothing Then CType(Grid.EditingControl, ComboBox).SelectedValue = Name
+                         Grid.EndEdit()
+                     End Sub
+        Choose(0, Nothing)
+        Choose(1, "hopy")
+        Assert.Equal({"Save Map field01.spm ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal({"hopy", "hopy"}, Map.Parse(Path.Combine(Variablen.PathOfMaps, "field01.spm"))._rsMonster.Select(Function(Actor) Actor.Monster))
+    End Sub
+
+    <Fact>
+    Public Sub SpawnPointMenuClearsAndAddsPointsThatTheSaveKeeps()
+        Sample.Load()
+        Dim Field As Map.MapData = Variablen.DataTable_Map.Rows(0)("Object")
+        Dim Window As New frm_Map_New(Field)
+        Dim Editor As MapControl = Window.MapControl1
         Dim Menu As ContextMenu = Editor.lb_SpawnPoints.ContextMenu
         Editor.lb_SpawnPoints.SelectedIndex = 0
         Assert.Equal("Clear Point", Menu.MenuItems(0).Text)
         Menu.MenuItems(0).PerformClick()
-        Assert.IsType(Of String)(Editor.lb_SpawnPoints.Items(0))
+        Assert.Equal("001 <empty>", Editor.lb_SpawnPoints.Items(0))
         Editor.lb_SpawnPoints.SelectedIndex = 5
         Assert.Equal("New Point", Menu.MenuItems(0).Text)
         Editor.tb_SpawnPointX.Text = "ten"
@@ -349,7 +368,12 @@ Public Class WindowTests
         Editor.tb_SpawnPointX.Text = "10"
         Editor.tb_SpawnPointZ.Text = "20"
         Menu.MenuItems(0).PerformClick()
-        Assert.Equal(10, DirectCast(Editor.lb_SpawnPoints.Items(5), MapControl.SpawnPoint).X)
+        Assert.StartsWith("006 1 000010", Editor.lb_SpawnPoints.GetItemText(Editor.lb_SpawnPoints.Items(5)))
+        Assert.Equal({"Save Map field01.spm ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+
+        Dim Again As MapControl = New frm_Map_New(Field).MapControl1
+        Assert.IsType(Of String)(Again.lb_SpawnPoints.Items(0))
+        Assert.Equal(10, DirectCast(Again.lb_SpawnPoints.Items(5), MapControl.SpawnPoint).X)
     End Sub
 
 End Class
