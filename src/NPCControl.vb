@@ -4,6 +4,8 @@
 Public Class NPCControl
     Private _SelectedNPC As NPChar.NPC
     Private OldTextFile As String = ""
+    ''' <summary>True once edited text was parsed into the NPC, so closing offers to save it.</summary>
+    Private TextEdited As Boolean
 
     Public Property CurrentNPC() As NPChar.NPC
         Get
@@ -21,21 +23,29 @@ Public Class NPCControl
     End Property
 
     ''' <summary>
-    ''' Parses edited text into the NPC; True when the text had changed.
+    ''' Parses edited text into the NPC, finding its name file beside it.
     ''' </summary>
-    Private Function ParseText() As Boolean
-        If _SelectedNPC Is Nothing OrElse OldTextFile = ptb_NPC_File.Text Then Return False
-        CurrentNPC = NPChar.Parse(ptb_NPC_File.Lines.ToList, _SelectedNPC.FileName)
-        Return True
-    End Function
+    Private Sub ParseText()
+        If _SelectedNPC Is Nothing OrElse OldTextFile = ptb_NPC_File.Text Then Exit Sub
+        CurrentNPC = NPChar.Parse(ptb_NPC_File.Lines.ToList, IO.Path.Combine(Variablen.PathOfNPC, _SelectedNPC.FileName))
+        TextEdited = True
+    End Sub
 
     Private Sub TC_NPC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TC_NPC.SelectedIndexChanged
         ParseText()
     End Sub
 
+    ''' <summary>
+    ''' Saves an edited NPC on Yes and puts it into the search table in place of the one loaded.
+    ''' </summary>
     Public Sub SaveNPC()
-        If ParseText() AndAlso MessageBox.Show(String.Format("Save NPC {0} ?", _SelectedNPC.FileName), "Save Changes?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        ParseText()
+        If TextEdited AndAlso MessageBox.Show(String.Format("Save NPC {0} ?", _SelectedNPC.FileName), "Save Changes?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             NPChar.SaveNPCFile(_SelectedNPC)
+            Dim Row As DataRow = DataTable_NPC.Select(String.Format("FileName='{0}'", _SelectedNPC.FileName.Replace("'", "''")))(0)
+            Dim Index As Integer = CType(Row("ID"), Integer)
+            DataTable_NPC.Rows.Remove(Row)
+            AddToDatatable(DataTable_NPC, _SelectedNPC, Index)
         End If
     End Sub
 End Class

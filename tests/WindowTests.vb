@@ -312,24 +312,28 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub NPCEditorShowsTheTextAndSavesAnEditOnYesOnly()
+    Public Sub NPCEditorSavesAnEditOnYesOnlyAndKeepsItsNameFile()
         Sample.Load()
         Dim File As String = Path.Combine(Variablen.PathOfNPC, "npc01.npc")
+        Dim Open = Function() New frm_NPC_New(Variablen.DataTable_NPC.Rows(0)("Object"))
         Dim Edit = Sub(Window As frm_NPC_New, Level As String)
                        Window.NpcControl1.ptb_NPC_File.Text = Window.NpcControl1.ptb_NPC_File.Text.Replace(NPChar.NPC_Commands.Level & Chr(9) & "20", NPChar.NPC_Commands.Level & Chr(9) & Level)
+                       Window.NpcControl1.TC_NPC.SelectedTab = Window.NpcControl1.tp_Log
                    End Sub
-        Dim First As New frm_NPC_New(NPChar.Load(File))
+        Dim First As frm_NPC_New = Open()
         Assert.Equal("npc01.npc", First.Text)
         Assert.Contains("Merchant", First.NpcControl1.ptb_NPC_File.Text)
         Edit(First, "31")
         Assert.Single(Answering(DialogResult.No, Sub() First.Close()))
         Assert.Equal(20, NPChar.Load(File).Level)
 
-        Dim Second As New frm_NPC_New(NPChar.Load(File))
+        Dim Second As frm_NPC_New = Open()
         Edit(Second, "30")
         Assert.Equal({"Save NPC npc01.npc ?"}, Answering(DialogResult.Yes, Sub() Second.Close()))
         Assert.Equal(30, NPChar.Load(File).Level)
+        Assert.Equal({"*J_NAME ""Merchant""", "*J_CHAT ""Welcome!"""}, Lines(Path.Combine(Variablen.PathOfNPC, "Name", "npc01.txt")))
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfNPC, "PriTaTor_Backup")))
+        Assert.Equal(30, Open().NpcControl1.CurrentNPC.Level)
     End Sub
 
 
