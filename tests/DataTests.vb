@@ -23,6 +23,8 @@ Public Class DataTests
         Assert.Equal(12, Again.Level)
         Assert.Equal(4, Again.sDamageMinMin)
         Assert.Equal("Long Sword", Again.ZhoonName.J_Name)
+        Dim Comments = Lines(Path.Combine(Variablen.PathOfItems, "WA101.txt")).Where(Function(Line) Line.StartsWith("//")).ToList
+        Assert.Equal(Comments.Distinct.Count, Comments.Count)
     End Sub
 
     <Fact>

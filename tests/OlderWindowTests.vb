@@ -18,7 +18,7 @@ Public Class OlderWindowTests
         Assert.Equal("Short Sword", Window.tb_Item_EnglishName.Text)
         Window.tb_Item_ColorGlowRed.Text = "255"
         Assert.Equal(255, DirectCast(Window.pb_GlowColor.Image, Bitmap).GetPixel(1, 1).R)
-        Assert.Equal("1:6.67", Window.dgw_DropInformation.Rows(0).Cells("Drop_Chance").FormattedValue)
+        Assert.Equal("1:6,67", Window.dgw_DropInformation.Rows(0).Cells("Drop_Chance").FormattedValue)
         Raise(Window.dgw_DropInformation, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
         Assert.Equal("8", Windows(Of frm_Monster).Single.tb_Monster_Level.Text)
 

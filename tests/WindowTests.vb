@@ -144,8 +144,8 @@ Public Class WindowTests
         Dim Glow As Color = DirectCast(Editor.pb_GlowColor.Image, Bitmap).GetPixel(1, 1)
         Assert.Equal({200, 200}, {CInt(Glow.A), CInt(Glow.R)})
         Dim Drop As DataGridViewRow = Editor.dgw_DropInformation.Rows(0)
-        Assert.Equal("1:6.67", Drop.Cells("Drop_Chance").FormattedValue)
-        Assert.Equal("15.000%", Drop.Cells("Drop_Chance_In_Prozent").FormattedValue)
+        Assert.Equal("1:6,67", Drop.Cells("Drop_Chance").FormattedValue)
+        Assert.Equal("15,000%", Drop.Cells("Drop_Chance_In_Prozent").FormattedValue)
         Assert.Contains("WA101", Editor.ptb_Item_File.Text)
 
         Editor.tb_Item_Price.Text = "555"
@@ -157,6 +157,18 @@ Public Class WindowTests
         Assert.Equal(555, Saved.Price)
         Assert.Equal(12, Saved.Level)
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfItems, "PriTaTor_Backup")))
+    End Sub
+
+    <Fact>
+    Public Sub ItemEditorShowsAndSavesDecimalsUnderTheProgramsCulture()
+        Sample.Load()
+        Dim Window As New frm_Item_New(Variablen.GetItemByItemCode("DA101"))
+        Dim Editor As ItemContol = Window.ItemContol1
+        Assert.Equal({"1,500", "2,500"}, {Editor.tb_Item_fAbsorbMin.Text, Editor.tb_Item_fAbsorbMax.Text})
+        Editor.tb_Item_Price.Text = "301"
+        Answering(DialogResult.Yes, Sub() Window.Close())
+        Dim Saved As Items.Item = New Items().Load(Path.Combine(Variablen.PathOfItems, "DA101.txt"))
+        Assert.Equal({1.5F, 2.5F}, {Saved.fAbsorbMin, Saved.fAbsorbMax})
     End Sub
 
     <Fact>
@@ -203,7 +215,7 @@ Public Class WindowTests
         Assert.Equal("150", Editor.tb_Monster_Exp.Text)
         Assert.Equal("Hopy", Editor.tb_Monster_ZhoonName.Text)
         Assert.Equal({"Small", "Daemon", "True", "Day"}, {Editor.cb_Monster_SizeLevel.Text, Editor.cb_Monster_Type.Text, Editor.cb_Monster_State.Text, Editor.cb_Monster_ActiveHour.Text})
-        Assert.Equal("30.00%", Editor.dgv_DropList.Rows(0).Cells("Share").FormattedValue)
+        Assert.Equal("30,00%", Editor.dgv_DropList.Rows(0).Cells("Share").FormattedValue)
         Assert.Equal("DA101", Editor.dgv_DropList.Rows(0).Cells(3).Value)
         Assert.Equal({"Actor", "Boss guard"}, Editor.dgv_SpawnInMap.Rows.Cast(Of DataGridViewRow).Select(Function(Row) CStr(Row.Cells("SpawnType").Value)))
         Assert.Contains("hopy", Editor.PriTaTorTextBox1.Text)
