@@ -18,7 +18,7 @@ Partial Public Class frm_Item
     ''' Runs for all five glow boxes so the swatch follows every edit. BlinkTime changes also
     ''' redraw, though its value is not read here.
     ''' </summary>
-    Private Sub tb_Item_ColorGlowBlue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Item_ColorGlowBlinkTime.TextChanged, tb_Item_ColorGlowRed.TextChanged, tb_Item_ColorGlowGreen.TextChanged, tb_Item_ColorGlowBlue.TextChanged, tb_Item_ColorGlowAlpha.TextChanged
+    Private Sub tb_Item_EffectColorBlue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Item_EffectColorBlinkTime.TextChanged, tb_Item_EffectColorRed.TextChanged, tb_Item_EffectColorGreen.TextChanged, tb_Item_EffectColorBlue.TextChanged, tb_Item_EffectColorAlpha.TextChanged
 
         ' Empty or non-numeric boxes leave their component at 0 rather than raising an error.
         Dim R As Integer = 0
@@ -26,27 +26,27 @@ Partial Public Class frm_Item
         Dim B As Integer = 0
         Dim A As Integer = 0
 
-        If IsNumeric(tb_Item_ColorGlowRed.Text) Then
+        If IsNumeric(tb_Item_EffectColorRed.Text) Then
             ' CInt rounds a fractional entry to the nearest even integer, so "12.5" gives 12 and
             ' "13.5" gives 14.
-            R = CInt(tb_Item_ColorGlowRed.Text.Trim())
+            R = CInt(tb_Item_EffectColorRed.Text.Trim())
             ' Color.FromArgb throws for components outside 0–255, so each value is clamped first:
             ' 300 becomes 255 and -5 becomes 0.
             If R > 255 Then R = 255
             If R < 0 Then R = 0
         End If
-        If IsNumeric(tb_Item_ColorGlowBlue.Text) Then
-            B = CInt(tb_Item_ColorGlowBlue.Text.Trim())
+        If IsNumeric(tb_Item_EffectColorBlue.Text) Then
+            B = CInt(tb_Item_EffectColorBlue.Text.Trim())
             If B > 255 Then B = 255
             If B < 0 Then B = 0
         End If
-        If IsNumeric(tb_Item_ColorGlowGreen.Text) Then
-            G = CInt(tb_Item_ColorGlowGreen.Text.Trim())
+        If IsNumeric(tb_Item_EffectColorGreen.Text) Then
+            G = CInt(tb_Item_EffectColorGreen.Text.Trim())
             If G > 255 Then G = 255
             If G < 0 Then G = 0
         End If
-        If IsNumeric(tb_Item_ColorGlowAlpha.Text) Then
-            A = CInt(tb_Item_ColorGlowAlpha.Text.Trim())
+        If IsNumeric(tb_Item_EffectColorAlpha.Text) Then
+            A = CInt(tb_Item_EffectColorAlpha.Text.Trim())
             If A > 255 Then A = 255
             If A < 0 Then A = 0
         End If

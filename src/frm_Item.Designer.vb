@@ -184,13 +184,13 @@ Partial Class frm_Item
         Me.tb_Item_QuestID = New System.Windows.Forms.TextBox()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.tb_Item_Code = New System.Windows.Forms.TextBox()
-        Me.tb_Item_ColorGlowBlinkTime = New System.Windows.Forms.TextBox()
-        Me.tb_Item_ColorGlowAlpha = New System.Windows.Forms.TextBox()
+        Me.tb_Item_EffectColorBlinkTime = New System.Windows.Forms.TextBox()
+        Me.tb_Item_EffectColorAlpha = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.tb_Item_ColorGlowRed = New System.Windows.Forms.TextBox()
-        Me.tb_Item_ColorGlowGreen = New System.Windows.Forms.TextBox()
+        Me.tb_Item_EffectColorRed = New System.Windows.Forms.TextBox()
+        Me.tb_Item_EffectColorGreen = New System.Windows.Forms.TextBox()
         Me.Label49 = New System.Windows.Forms.Label()
-        Me.tb_Item_ColorGlowBlue = New System.Windows.Forms.TextBox()
+        Me.tb_Item_EffectColorBlue = New System.Windows.Forms.TextBox()
         Me.cb_Item_Enable_Wind = New System.Windows.Forms.CheckBox()
         Me.cb_Item_Enable_Water = New System.Windows.Forms.CheckBox()
         Me.cb_Item_Enable_Nature = New System.Windows.Forms.CheckBox()
@@ -1833,21 +1833,21 @@ Partial Class frm_Item
         Me.tb_Item_Code.Size = New System.Drawing.Size(75, 20)
         Me.tb_Item_Code.TabIndex = 53
         '
-        'tb_Item_ColorGlowBlinkTime
+        'tb_Item_EffectColorBlinkTime
         '
-        Me.tb_Item_ColorGlowBlinkTime.BackColor = System.Drawing.SystemColors.Window
-        Me.tb_Item_ColorGlowBlinkTime.Location = New System.Drawing.Point(117, 139)
-        Me.tb_Item_ColorGlowBlinkTime.Name = "tb_Item_ColorGlowBlinkTime"
-        Me.tb_Item_ColorGlowBlinkTime.Size = New System.Drawing.Size(33, 20)
-        Me.tb_Item_ColorGlowBlinkTime.TabIndex = 73
+        Me.tb_Item_EffectColorBlinkTime.BackColor = System.Drawing.SystemColors.Window
+        Me.tb_Item_EffectColorBlinkTime.Location = New System.Drawing.Point(117, 139)
+        Me.tb_Item_EffectColorBlinkTime.Name = "tb_Item_EffectColorBlinkTime"
+        Me.tb_Item_EffectColorBlinkTime.Size = New System.Drawing.Size(33, 20)
+        Me.tb_Item_EffectColorBlinkTime.TabIndex = 73
         '
-        'tb_Item_ColorGlowAlpha
+        'tb_Item_EffectColorAlpha
         '
-        Me.tb_Item_ColorGlowAlpha.BackColor = System.Drawing.SystemColors.Window
-        Me.tb_Item_ColorGlowAlpha.Location = New System.Drawing.Point(83, 139)
-        Me.tb_Item_ColorGlowAlpha.Name = "tb_Item_ColorGlowAlpha"
-        Me.tb_Item_ColorGlowAlpha.Size = New System.Drawing.Size(33, 20)
-        Me.tb_Item_ColorGlowAlpha.TabIndex = 72
+        Me.tb_Item_EffectColorAlpha.BackColor = System.Drawing.SystemColors.Window
+        Me.tb_Item_EffectColorAlpha.Location = New System.Drawing.Point(83, 139)
+        Me.tb_Item_EffectColorAlpha.Name = "tb_Item_EffectColorAlpha"
+        Me.tb_Item_EffectColorAlpha.Size = New System.Drawing.Size(33, 20)
+        Me.tb_Item_EffectColorAlpha.TabIndex = 72
         '
         'Label5
         '
@@ -1858,21 +1858,21 @@ Partial Class frm_Item
         Me.Label5.TabIndex = 70
         Me.Label5.Text = "Alpha / Blink"
         '
-        'tb_Item_ColorGlowRed
+        'tb_Item_EffectColorRed
         '
-        Me.tb_Item_ColorGlowRed.BackColor = System.Drawing.Color.Tomato
-        Me.tb_Item_ColorGlowRed.Location = New System.Drawing.Point(151, 15)
-        Me.tb_Item_ColorGlowRed.Name = "tb_Item_ColorGlowRed"
-        Me.tb_Item_ColorGlowRed.Size = New System.Drawing.Size(33, 20)
-        Me.tb_Item_ColorGlowRed.TabIndex = 61
+        Me.tb_Item_EffectColorRed.BackColor = System.Drawing.Color.Tomato
+        Me.tb_Item_EffectColorRed.Location = New System.Drawing.Point(151, 15)
+        Me.tb_Item_EffectColorRed.Name = "tb_Item_EffectColorRed"
+        Me.tb_Item_EffectColorRed.Size = New System.Drawing.Size(33, 20)
+        Me.tb_Item_EffectColorRed.TabIndex = 61
         '
-        'tb_Item_ColorGlowGreen
+        'tb_Item_EffectColorGreen
         '
-        Me.tb_Item_ColorGlowGreen.BackColor = System.Drawing.Color.ForestGreen
-        Me.tb_Item_ColorGlowGreen.Location = New System.Drawing.Point(117, 15)
-        Me.tb_Item_ColorGlowGreen.Name = "tb_Item_ColorGlowGreen"
-        Me.tb_Item_ColorGlowGreen.Size = New System.Drawing.Size(33, 20)
-        Me.tb_Item_ColorGlowGreen.TabIndex = 60
+        Me.tb_Item_EffectColorGreen.BackColor = System.Drawing.Color.ForestGreen
+        Me.tb_Item_EffectColorGreen.Location = New System.Drawing.Point(117, 15)
+        Me.tb_Item_EffectColorGreen.Name = "tb_Item_EffectColorGreen"
+        Me.tb_Item_EffectColorGreen.Size = New System.Drawing.Size(33, 20)
+        Me.tb_Item_EffectColorGreen.TabIndex = 60
         '
         'Label49
         '
@@ -1883,13 +1883,13 @@ Partial Class frm_Item
         Me.Label49.TabIndex = 58
         Me.Label49.Text = "Color Glow:"
         '
-        'tb_Item_ColorGlowBlue
+        'tb_Item_EffectColorBlue
         '
-        Me.tb_Item_ColorGlowBlue.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.tb_Item_ColorGlowBlue.Location = New System.Drawing.Point(83, 15)
-        Me.tb_Item_ColorGlowBlue.Name = "tb_Item_ColorGlowBlue"
-        Me.tb_Item_ColorGlowBlue.Size = New System.Drawing.Size(33, 20)
-        Me.tb_Item_ColorGlowBlue.TabIndex = 57
+        Me.tb_Item_EffectColorBlue.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.tb_Item_EffectColorBlue.Location = New System.Drawing.Point(83, 15)
+        Me.tb_Item_EffectColorBlue.Name = "tb_Item_EffectColorBlue"
+        Me.tb_Item_EffectColorBlue.Size = New System.Drawing.Size(33, 20)
+        Me.tb_Item_EffectColorBlue.TabIndex = 57
         '
         'cb_Item_Enable_Wind
         '
@@ -2035,12 +2035,12 @@ Partial Class frm_Item
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.pb_GlowColor)
-        Me.GroupBox2.Controls.Add(Me.tb_Item_ColorGlowBlue)
+        Me.GroupBox2.Controls.Add(Me.tb_Item_EffectColorBlue)
         Me.GroupBox2.Controls.Add(Me.Label49)
-        Me.GroupBox2.Controls.Add(Me.tb_Item_ColorGlowGreen)
-        Me.GroupBox2.Controls.Add(Me.tb_Item_ColorGlowRed)
-        Me.GroupBox2.Controls.Add(Me.tb_Item_ColorGlowAlpha)
-        Me.GroupBox2.Controls.Add(Me.tb_Item_ColorGlowBlinkTime)
+        Me.GroupBox2.Controls.Add(Me.tb_Item_EffectColorGreen)
+        Me.GroupBox2.Controls.Add(Me.tb_Item_EffectColorRed)
+        Me.GroupBox2.Controls.Add(Me.tb_Item_EffectColorAlpha)
+        Me.GroupBox2.Controls.Add(Me.tb_Item_EffectColorBlinkTime)
         Me.GroupBox2.Controls.Add(Me.Label5)
         Me.GroupBox2.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox2.Name = "GroupBox2"

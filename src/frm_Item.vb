@@ -29,8 +29,8 @@ Partial Public Class frm_Item
     Friend WithEvents cb_Item_Enable_ManaRaise As System.Windows.Forms.CheckBox
     Friend WithEvents cb_Item_Enable_Is_Technical_Skill As System.Windows.Forms.CheckBox
     Friend WithEvents cb_Item_Enable_Is_Magical_Skill As System.Windows.Forms.CheckBox
-    Friend WithEvents tb_Item_ColorGlowBlinkTime As System.Windows.Forms.TextBox
-    Friend WithEvents tb_Item_ColorGlowAlpha As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Item_EffectColorBlinkTime As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Item_EffectColorAlpha As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents cb_Item_Enable_Regeneration_Mana As System.Windows.Forms.CheckBox
     Friend WithEvents cb_Item_Enable_Regeneration_Health As System.Windows.Forms.CheckBox
@@ -38,12 +38,12 @@ Partial Public Class frm_Item
     Friend WithEvents cb_Item_Enable_AddHealth As System.Windows.Forms.CheckBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents tb_Item_Effect_Settings As System.Windows.Forms.TextBox
-    Friend WithEvents tb_Item_ColorGlowRed As System.Windows.Forms.TextBox
-    Friend WithEvents tb_Item_ColorGlowGreen As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Item_EffectColorRed As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Item_EffectColorGreen As System.Windows.Forms.TextBox
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents Label49 As System.Windows.Forms.Label
     Friend WithEvents tb_Item_Name As System.Windows.Forms.TextBox
-    Friend WithEvents tb_Item_ColorGlowBlue As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Item_EffectColorBlue As System.Windows.Forms.TextBox
     Friend WithEvents tb_Item_EnglishName As System.Windows.Forms.TextBox
     Friend WithEvents Label48 As System.Windows.Forms.Label
     Friend WithEvents Label45 As System.Windows.Forms.Label

@@ -60,7 +60,7 @@ Partial Class frm_Monster
         Me.lb_Monster_MapName = New System.Windows.Forms.Label()
         Me.Label43 = New System.Windows.Forms.Label()
         Me.tb_Monster_MoveSpeed = New System.Windows.Forms.TextBox()
-        Me.tb_Monster_MapName = New System.Windows.Forms.TextBox()
+        Me.tb_Monster_szName = New System.Windows.Forms.TextBox()
         Me.Label42 = New System.Windows.Forms.Label()
         Me.tb_Monster_EventInformation = New System.Windows.Forms.TextBox()
         Me.tb_Monster_KeyStoneCorrectionValue2 = New System.Windows.Forms.TextBox()
@@ -73,12 +73,12 @@ Partial Class frm_Monster
         Me.tb_Monster_ApperingCountMax = New System.Windows.Forms.TextBox()
         Me.Label28 = New System.Windows.Forms.Label()
         Me.Label102 = New System.Windows.Forms.Label()
-        Me.tb_Monster_Experience = New System.Windows.Forms.TextBox()
+        Me.tb_Monster_Exp = New System.Windows.Forms.TextBox()
         Me.Label80 = New System.Windows.Forms.Label()
         Me.cb_Monster_Glow = New System.Windows.Forms.CheckBox()
         Me.tb_Monster_Size = New System.Windows.Forms.TextBox()
         Me.Label27 = New System.Windows.Forms.Label()
-        Me.tb_Monster_Shadow = New System.Windows.Forms.ComboBox()
+        Me.tb_Monster_SizeLevel = New System.Windows.Forms.ComboBox()
         Me.tb_Monster_SoundEffect = New System.Windows.Forms.TextBox()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label34 = New System.Windows.Forms.Label()
@@ -529,7 +529,7 @@ Partial Class frm_Monster
         Me.gb_Monster_Settings.Controls.Add(Me.lb_Monster_MapName)
         Me.gb_Monster_Settings.Controls.Add(Me.Label43)
         Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_MoveSpeed)
-        Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_MapName)
+        Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_szName)
         Me.gb_Monster_Settings.Controls.Add(Me.Label42)
         Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_EventInformation)
         Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_KeyStoneCorrectionValue2)
@@ -542,12 +542,12 @@ Partial Class frm_Monster
         Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_ApperingCountMax)
         Me.gb_Monster_Settings.Controls.Add(Me.Label28)
         Me.gb_Monster_Settings.Controls.Add(Me.Label102)
-        Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_Experience)
+        Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_Exp)
         Me.gb_Monster_Settings.Controls.Add(Me.Label80)
         Me.gb_Monster_Settings.Controls.Add(Me.cb_Monster_Glow)
         Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_Size)
         Me.gb_Monster_Settings.Controls.Add(Me.Label27)
-        Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_Shadow)
+        Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_SizeLevel)
         Me.gb_Monster_Settings.Controls.Add(Me.tb_Monster_SoundEffect)
         Me.gb_Monster_Settings.Controls.Add(Me.Label16)
         Me.gb_Monster_Settings.Controls.Add(Me.Label34)
@@ -682,12 +682,12 @@ Partial Class frm_Monster
         Me.tb_Monster_MoveSpeed.Size = New System.Drawing.Size(75, 20)
         Me.tb_Monster_MoveSpeed.TabIndex = 72
         '
-        'tb_Monster_MapName
+        'tb_Monster_szName
         '
-        Me.tb_Monster_MapName.Location = New System.Drawing.Point(99, 42)
-        Me.tb_Monster_MapName.Name = "tb_Monster_MapName"
-        Me.tb_Monster_MapName.Size = New System.Drawing.Size(75, 20)
-        Me.tb_Monster_MapName.TabIndex = 12
+        Me.tb_Monster_szName.Location = New System.Drawing.Point(99, 42)
+        Me.tb_Monster_szName.Name = "tb_Monster_szName"
+        Me.tb_Monster_szName.Size = New System.Drawing.Size(75, 20)
+        Me.tb_Monster_szName.TabIndex = 12
         '
         'Label42
         '
@@ -788,12 +788,12 @@ Partial Class frm_Monster
         Me.Label102.TabIndex = 40
         Me.Label102.Text = "Shadow Size:"
         '
-        'tb_Monster_Experience
+        'tb_Monster_Exp
         '
-        Me.tb_Monster_Experience.Location = New System.Drawing.Point(99, 329)
-        Me.tb_Monster_Experience.Name = "tb_Monster_Experience"
-        Me.tb_Monster_Experience.Size = New System.Drawing.Size(75, 20)
-        Me.tb_Monster_Experience.TabIndex = 34
+        Me.tb_Monster_Exp.Location = New System.Drawing.Point(99, 329)
+        Me.tb_Monster_Exp.Name = "tb_Monster_Exp"
+        Me.tb_Monster_Exp.Size = New System.Drawing.Size(75, 20)
+        Me.tb_Monster_Exp.TabIndex = 34
         '
         'Label80
         '
@@ -830,13 +830,13 @@ Partial Class frm_Monster
         Me.Label27.TabIndex = 33
         Me.Label27.Text = "Sound Effekt:"
         '
-        'tb_Monster_Shadow
+        'tb_Monster_SizeLevel
         '
-        Me.tb_Monster_Shadow.FormattingEnabled = True
-        Me.tb_Monster_Shadow.Location = New System.Drawing.Point(282, 76)
-        Me.tb_Monster_Shadow.Name = "tb_Monster_Shadow"
-        Me.tb_Monster_Shadow.Size = New System.Drawing.Size(92, 21)
-        Me.tb_Monster_Shadow.TabIndex = 39
+        Me.tb_Monster_SizeLevel.FormattingEnabled = True
+        Me.tb_Monster_SizeLevel.Location = New System.Drawing.Point(282, 76)
+        Me.tb_Monster_SizeLevel.Name = "tb_Monster_SizeLevel"
+        Me.tb_Monster_SizeLevel.Size = New System.Drawing.Size(92, 21)
+        Me.tb_Monster_SizeLevel.TabIndex = 39
         '
         'tb_Monster_SoundEffect
         '

@@ -41,12 +41,12 @@ Partial Public Class frm_Monster
 
     Public Sub FillCOB()
         tb_Monster_ActivityTime.Items.Clear()
-        tb_Monster_Shadow.Items.Clear()
+        tb_Monster_SizeLevel.Items.Clear()
 
         ' Every public field of Monster_Shadow becomes one choice, so a field added there appears
         ' here. GetFields does not promise declaration order.
         For Each FieldD As System.Reflection.FieldInfo In GetType(Monster.Monster_SizeLevel).GetFields
-            tb_Monster_Shadow.Items.Add(FieldD.GetValue(GetType(Monster.Monster_SizeLevel)))
+            tb_Monster_SizeLevel.Items.Add(FieldD.GetValue(GetType(Monster.Monster_SizeLevel)))
         Next
 
         tb_Monster_Type.Items.Clear()
@@ -69,12 +69,14 @@ Partial Public Class frm_Monster
     Private Sub TextBox1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tb_MonsterFile.Click, tb_MonsterFile.KeyUp
 
         Dim CurrIndex As Integer = tb_MonsterFile.SelectionStart
-        Dim CurrRow As Integer = tb_MonsterFile.GetLineFromCharIndex(CurrIndex)
+        ' The line is counted from the line feeds before the caret; Mono's GetLineFromCharIndex
+        ' counts one line more than Windows.
+        Dim CurrRow As Integer = tb_MonsterFile.Text.Substring(0, CurrIndex).Split(ControlChars.Lf).Length - 1
         ' Column is the offset from the start of the caret's line, counted from zero. Example: the
         ' line starts at char 40 and SelectionStart is 43, so the column is 3, shown as X:4.
         Dim CurrColumn As Integer = CurrIndex - tb_MonsterFile.GetFirstCharIndexFromLine(CurrRow)
 
-        Dim LineContent As String = tb_MonsterFile.Lines(tb_MonsterFile.GetLineFromCharIndex(CurrIndex))
+        Dim LineContent As String = tb_MonsterFile.Lines(CurrRow)
         ' Runs of spaces and tabs become one space, so the lookup sees the same line however the
         ' file pads it.
         LineContent = System.Text.RegularExpressions.Regex.Replace(LineContent, "[ \t]+", " ")

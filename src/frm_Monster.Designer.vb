@@ -63,7 +63,7 @@ Partial Class frm_Monster
     Friend WithEvents lb_Monster_MapName As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents tb_Monster_MoveSpeed As System.Windows.Forms.TextBox
-    Friend WithEvents tb_Monster_MapName As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Monster_szName As System.Windows.Forms.TextBox
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents tb_Monster_EventInformation As System.Windows.Forms.TextBox
     Friend WithEvents tb_Monster_KeyStoneCorrectionValue2 As System.Windows.Forms.TextBox
@@ -76,12 +76,12 @@ Partial Class frm_Monster
     Friend WithEvents tb_Monster_ApperingCountMax As System.Windows.Forms.TextBox
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents Label102 As System.Windows.Forms.Label
-    Friend WithEvents tb_Monster_Experience As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Monster_Exp As System.Windows.Forms.TextBox
     Friend WithEvents Label80 As System.Windows.Forms.Label
     Friend WithEvents cb_Monster_Glow As System.Windows.Forms.CheckBox
     Friend WithEvents tb_Monster_Size As System.Windows.Forms.TextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents tb_Monster_Shadow As System.Windows.Forms.ComboBox
+    Friend WithEvents tb_Monster_SizeLevel As System.Windows.Forms.ComboBox
     Friend WithEvents tb_Monster_SoundEffect As System.Windows.Forms.TextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label

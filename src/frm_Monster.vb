@@ -34,6 +34,10 @@ Partial Public Class frm_Monster
         End If
     End Sub
 
+    Private Sub dgv_DropList_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgv_DropList.CellValueChanged
+        CellChanged = True
+    End Sub
+
     Private Sub dgv_DropList_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles dgv_DropList.DragEnter
         If e.Data.GetDataPresent(GetType(Items.Item)) Then e.Effect = DragDropEffects.Copy
     End Sub
@@ -47,8 +51,8 @@ Partial Public Class frm_Monster
         CellChanged = True
     End Sub
 
-    Private Sub tb_Monster_Format(ByVal sender As Object, ByVal e As ListControlConvertEventArgs) Handles tb_Monster_Shadow.Format, tb_Monster_Type.Format
-        ShowValueName(If(sender Is tb_Monster_Shadow, GetType(Monster.Monster_SizeLevel), GetType(Monster.Monster_Type)), e)
+    Private Sub tb_Monster_Format(ByVal sender As Object, ByVal e As ListControlConvertEventArgs) Handles tb_Monster_SizeLevel.Format, tb_Monster_Type.Format
+        ShowValueName(If(sender Is tb_Monster_SizeLevel, GetType(Monster.Monster_SizeLevel), GetType(Monster.Monster_Type)), e)
     End Sub
 
 End Class

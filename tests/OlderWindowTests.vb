@@ -16,8 +16,10 @@ Public Class OlderWindowTests
         Dim Window As New frm_Item(Sword)
         Assert.Equal("WA101", Window.tb_Item_Code.Text)
         Assert.Equal("Short Sword", Window.tb_Item_EnglishName.Text)
-        Window.tb_Item_ColorGlowRed.Text = "255"
-        Assert.Equal(255, DirectCast(Window.pb_GlowColor.Image, Bitmap).GetPixel(1, 1).R)
+        Assert.Equal({"200", "55"}, {Window.tb_Item_EffectColorRed.Text, Window.tb_Item_EffectColorAlpha.Text})
+        Window.tb_Item_EffectColorAlpha.Text = "0"
+        Window.tb_Item_EffectColorRed.Text = "255"
+        Assert.Equal(Color.FromArgb(255, 255, 60, 30), DirectCast(Window.pb_GlowColor.Image, Bitmap).GetPixel(1, 1))
         Assert.Equal("1:6,67", Window.dgw_DropInformation.Rows(0).Cells("Drop_Chance").FormattedValue)
         Raise(Window.dgw_DropInformation, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
         Assert.Equal("8", Windows(Of frm_Monster).Single.tb_Monster_Level.Text)
@@ -25,6 +27,7 @@ Public Class OlderWindowTests
         Window.tb_Item_EnglishName.Text = "Old Sword"
         Assert.Equal({"Save Item WA101.txt ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
         Assert.Equal("Old Sword", Sword.EnglishName)
+        Assert.Equal(255, Sword.EffectColorRed)
     End Sub
 
     <Fact>
@@ -34,24 +37,32 @@ Public Class OlderWindowTests
         Dim Window As New frm_Monster(Hopy)
         Assert.Equal("8", Window.tb_Monster_Level.Text)
         Assert.Equal("Hopy", Window.tb_Monster_ZhoonName.Text)
-        Assert.Contains("Small", Window.tb_Monster_Shadow.Items.Cast(Of Object).Select(Function(Item) Window.tb_Monster_Shadow.GetItemText(Item)))
+        Assert.Equal({"hopy", "150", "Small"}, {Window.tb_Monster_szName.Text, Window.tb_Monster_Exp.Text, Window.tb_Monster_SizeLevel.Text})
+        Assert.Contains("Small", Window.tb_Monster_SizeLevel.Items.Cast(Of Object).Select(Function(Item) Window.tb_Monster_SizeLevel.GetItemText(Item)))
         Assert.Contains("Daemon", Window.tb_Monster_Type.Items.Cast(Of Object).Select(Function(Item) Window.tb_Monster_Type.GetItemText(Item)))
         Assert.Equal(3, Window.dgv_DropList.Rows.Cast(Of DataGridViewRow).Count(Function(Row) Not Row.IsNewRow))
         Assert.Equal(0, Window.dgw_Log.Rows.Count)
 
         Window.tb_MonsterFile.Select(0, 0)
         Raise(Window.tb_MonsterFile, "OnClick", EventArgs.Empty)
-        ' Mono's TextBox counts the caret's line one off, so only the form of the status is checked.
-        Assert.Matches("^X:-?\d+ Y:\d+ Command: \w+", Window.lbl_Status.Text)
+        Assert.Equal("X:1 Y:1 Command: no Command", Window.lbl_Status.Text)
+        Window.tb_MonsterFile.Select(Window.tb_MonsterFile.TextLength, 0)
+        Raise(Window.tb_MonsterFile, "OnClick", EventArgs.Empty)
+        Assert.Equal("X:1 Y:" & Window.tb_MonsterFile.Lines.Length & " Command: no Command", Window.lbl_Status.Text)
 
         Window.ANSIOEMKoreanUnifiedHangulCodeToolStripMenuItem.PerformClick()
         Assert.Contains("*레벨", Window.tb_MonsterFile.Text)
         Window.ANSILatin1WesternEuropeanWindowsToolStripMenuItem.PerformClick()
         Assert.Contains(Monster.Monster_Commands.Level, Window.tb_MonsterFile.Text)
 
-        Raise(Window.dgv_DropList, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetItemByItemCode("OS101")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-        Window.tb_Monster_Level.Text = "9"
+        Window.dgv_DropList.Rows(1).Cells("Rate").Value = 20
         Assert.Equal({"Save Monster hopy.inf ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal({30, 20, 10}, Hopy._FallItems.Select(Function(Drop) Drop.Rate))
+
+        Dim Again As New frm_Monster(Hopy)
+        Raise(Again.dgv_DropList, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetItemByItemCode("OS101")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Again.tb_Monster_Level.Text = "9"
+        Assert.Equal({"Save Monster hopy.inf ?"}, Answering(DialogResult.Yes, Sub() Again.Close()))
         Assert.Equal(9, Hopy.Level)
         Assert.Equal({"OS101"}, Hopy._FallItems.Last.Items)
     End Sub
