@@ -172,15 +172,8 @@ Partial Public Class MonsterControl
         Dim NewObject As Monster.MonsterData = Monster.Load(Path.Combine(Variablen.PathOfMonsters, _SelectedMonster.FileName))
         ' If the load returns Nothing, the table and the current monster are left unchanged.
         If NewObject Is Nothing Then Exit Sub
-        ' Single quotes are doubled because the file name goes inside a quoted DataTable.Select
-        ' filter.
-        Dim Row As DataRow = DataTable_Monster.Select(String.Format("FileName='{0}'", _SelectedMonster.FileName.Replace("'", "''")))(0)
-        Dim I As Integer = CType(Row("ID"), Integer)
-        DataTable_Monster.Rows.Remove(Row)
-
-        ' The reloaded monster is added back under the old ID, so the ID stays the same across the
-        ' reload.
-        AddToDatatable(DataTable_Monster, NewObject, I)
+        ' The reloaded monster takes the old row's place under its ID.
+        ReplaceInDatatable(DataTable_Monster, NewObject, _SelectedMonster.FileName)
         ' The table is queried again so that CurrentMonster points to the newly added row's
         ' object.
         CurrentMonster = DataTable_Monster.Select(String.Format("FileName='{0}'", _SelectedMonster.FileName.Replace("'", "''")))(0)("Object")

@@ -42,10 +42,7 @@ Public Class NPCControl
         ParseText()
         If TextEdited AndAlso MessageBox.Show(String.Format("Save NPC {0} ?", _SelectedNPC.FileName), "Save Changes?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             NPChar.SaveNPCFile(_SelectedNPC)
-            Dim Row As DataRow = DataTable_NPC.Select(String.Format("FileName='{0}'", _SelectedNPC.FileName.Replace("'", "''")))(0)
-            Dim Index As Integer = CType(Row("ID"), Integer)
-            DataTable_NPC.Rows.Remove(Row)
-            AddToDatatable(DataTable_NPC, _SelectedNPC, Index)
+            ReplaceInDatatable(DataTable_NPC, _SelectedNPC, _SelectedNPC.FileName)
         End If
     End Sub
 End Class

@@ -295,6 +295,19 @@ Public Class Variablen
     End Function
 
     ''' <summary>
+    ''' Puts ObjectToInsert in place of the row with this FileName, under the same ID, so the ID
+    ''' stays the same across a reload or a save.
+    ''' </summary>
+    Public Shared Sub ReplaceInDatatable(DataTable As DataTable, ObjectToInsert As Object, FileName As String)
+        ' Single quotes are doubled because the file name goes inside a quoted DataTable.Select
+        ' filter.
+        Dim Row As DataRow = DataTable.Select(String.Format("FileName='{0}'", FileName.Replace("'", "''")))(0)
+        Dim I As Integer = CType(Row("ID"), Integer)
+        DataTable.Rows.Remove(Row)
+        AddToDatatable(DataTable, ObjectToInsert, I)
+    End Sub
+
+    ''' <summary>
     ''' The table must already hold "ID", "Object" and one column per public field, except Image
     ''' fields, as built by UpdateMonsterDataRow. Any exception is swallowed and the row is not
     ''' added.
