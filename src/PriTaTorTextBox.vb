@@ -31,6 +31,8 @@ Public Class PriTaTorTextBox
     ''' </summary>
     Private Enc As Encoding = Encoding.Western_European
     Private mText As String = ""
+    ''' <summary>mText as the Korean view shows it, to tell an edit there from the view alone.</summary>
+    Private mKorean As String
     Private _T As Type
 #End Region
 
@@ -40,11 +42,20 @@ Public Class PriTaTorTextBox
     ''' </summary>
     Public Overrides Property Text As String
         Get
-            Return TB_Object.Text
+            ' The Korean view hands out the file's own text, or an edit there turned back into
+            ' the file's codepage 1252 characters.
+            If Enc = Encoding.Western_European Then Return TB_Object.Text
+            If TB_Object.Text = mKorean Then Return mText
+            Return StringOperations.ByteArrayToTextString(StringOperations.TextStringToByteArray(TB_Object.Text, 949), 1252)
         End Get
         Set(value As String)
             TB_Object.Text = value
             mText = value
+            ' A text given in the Korean view is shown as that view shows it.
+            If Enc = Encoding.Korean Then
+                Enc = Encoding.Western_European
+                ANSIOEMKoreanUnifiedHangulCodeToolStripMenuItem_Click(Me, EventArgs.Empty)
+            End If
         End Set
     End Property
     ''' <summary>
@@ -69,6 +80,7 @@ Public Class PriTaTorTextBox
     ''' <remarks></remarks>
     Public ReadOnly Property Lines As String()
         Get
+            If Enc = Encoding.Korean Then Return Text.Split({vbCrLf, vbLf}, StringSplitOptions.None)
             Return TB_Object.Lines
         End Get
     End Property
@@ -99,7 +111,8 @@ Public Class PriTaTorTextBox
         ' repeated switches never stack one conversion on another.
         TB_Object.Text = mText
         ' Re-reads the codepage 1252 bytes of the text as codepage 949.
-        TB_Object.Text = StringOperations.ByteArrayToTextString(StringOperations.TextStringToByteArray(Text.ToString, 1252), 949)
+        TB_Object.Text = StringOperations.ByteArrayToTextString(StringOperations.TextStringToByteArray(mText, 1252), 949)
+        mKorean = TB_Object.Text
     End Sub
     Private Sub ANSILatin1WesternEuropeanWindowsToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ANSILatin1WesternEuropeanWindowsToolStripMenuItem.Click
         If Enc = Encoding.Western_European Then Exit Sub
