@@ -177,7 +177,7 @@ Public Class NPChar
         Public Const Level As String = "*·¹º§ "
         Public Const szName As String = "*ÀÌ¸§ "
         Public Const Name As String = "*Name "
-        Public Const lpDialogMessage As String = "*´ëÈ "
+        Public Const lpDialogMessage As String = "*´ëÈ" & ChrW(173) & " "
         Public Const SellAttackItem As String = "*¹«±âÆÇ¸Å "
         Public Const SellDefenceItem As String = "*¹æ¾î±¸ÆÇ¸Å "
         ''' <summary>
@@ -370,7 +370,7 @@ Public Class NPChar
                                 Logfile.AddError(FileName, RetVal, ActualLine, Line, "Error in Parsing NPC Value", Logfile.ErrorType.Value_Error__)
                             End If
                         End If
-                        tParameter = "*´ëÈ " ' 1+   ArrString
+                        tParameter = "*´ëÈ" & ChrW(173) & " " ' 1+   ArrString
                         tMin = 1
                         If Line.Trim.StartsWith(tParameter) Then
                             Dim Ret() As Object = {Nothing}
@@ -980,7 +980,7 @@ Public Class NPChar
                 ' Integer fields are converted to Nullable(Of Single) to use the numeric
                 ' UpdateCommand overload. A Nothing value passes through as Nothing.
                 CMDParse.UpdateCommand(line, Command, CType(ThisNPC.Level, Nullable(Of Single)), ToR, GetType(NPChar.NPC_Commands))
-                Command = "*´ëÈ "
+                Command = "*´ëÈ" & ChrW(173) & " "
                 ' One UpdateCommand call per stored dialog line, in the order the lines were read.
                 For Each s In ThisNPC._lpDialogMessage
                     CMDParse.UpdateCommand(line, Command, s, True, ToR, GetType(NPChar.NPC_Commands))

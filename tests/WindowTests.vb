@@ -110,9 +110,28 @@ Public Class WindowTests
         Dim Loaded As String = Items.iniCodes.Level & "12"
         Box.Text = Loaded
         Box.ANSIOEMKoreanUnifiedHangulCodeToolStripMenuItem.PerformClick()
-        Assert.Equal("*레벨 12", Box.Text)
+        Assert.Equal("*레벨 12", Box.TB_Object.Text)
+        Assert.Equal(Loaded, Box.Text)
         Box.ANSILatin1WesternEuropeanWindowsToolStripMenuItem.PerformClick()
         Assert.Equal(Loaded, Box.Text)
+        Box.ANSIOEMKoreanUnifiedHangulCodeToolStripMenuItem.PerformClick()
+        Box.TB_Object.Text = "*레벨 13" & vbLf & "//"
+        Assert.Equal({Items.iniCodes.Level & "13", "//"}, Box.Lines)
+    End Sub
+
+    <Fact>
+    Public Sub ItemEditorViewedInKoreanKeepsTheItemAndAsksNothing()
+        Sample.Load()
+        Dim File As String = Path.Combine(Variablen.PathOfItems, "WA101.txt")
+        Dim Before As Byte() = IO.File.ReadAllBytes(File)
+        Dim Window As New frm_Item_New(Variablen.GetItemByItemCode("WA101"))
+        Dim Editor As ItemContol = Window.ItemContol1
+        Editor.TabControl1.SelectedTab = Editor.tb_File
+        Editor.ptb_Item_File.ANSIOEMKoreanUnifiedHangulCodeToolStripMenuItem.PerformClick()
+        Editor.TabControl1.SelectedTab = Editor.TP_General
+        Assert.Equal("12", Editor.tb_Item_Level.Text)
+        Assert.Empty(Answering(DialogResult.Yes, Sub() Window.Close()))
+        Assert.Equal(Before, IO.File.ReadAllBytes(File))
     End Sub
 
     <Fact>
@@ -346,6 +365,19 @@ Public Class WindowTests
         Assert.Equal({"*J_NAME ""Merchant""", "*J_CHAT ""Welcome!"""}, Lines(Path.Combine(Variablen.PathOfNPC, "Name", "npc01.txt")))
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfNPC, "PriTaTor_Backup")))
         Assert.Equal(30, Open().NpcControl1.CurrentNPC.Level)
+    End Sub
+
+    <Fact>
+    Public Sub NPCDialogLinesAreReadAndSavedBack()
+        Sample.Load()
+        Dim File As String = Path.Combine(Variablen.PathOfNPC, "npc01.npc")
+        Dim Dialog As String = "*" & Chr(&HB4) & Chr(&HEB) & Chr(&HC8) & ChrW(&HAD) & Chr(9)
+        IO.File.AppendAllText(File, Dialog & """Hello traveller""" & vbCrLf & Dialog & """Safe roads""" & vbCrLf, Text.Encoding.GetEncoding(1252))
+        Dim Window As New frm_NPC_New(NPChar.Load(File))
+        Assert.Equal({"Hello traveller", "Safe roads"}, Window.NpcControl1.CurrentNPC._lpDialogMessage)
+        Window.NpcControl1.ptb_NPC_File.Text = Window.NpcControl1.ptb_NPC_File.Text.Replace(NPChar.NPC_Commands.Level & Chr(9) & "20", NPChar.NPC_Commands.Level & Chr(9) & "21")
+        Answering(DialogResult.Yes, Sub() Window.Close())
+        Assert.Equal({"Hello traveller", "Safe roads"}, NPChar.Load(File)._lpDialogMessage)
     End Sub
 
 
