@@ -109,7 +109,6 @@ Public Class PriTaTorTextBox
         Enc = Encoding.Korean
         ' The conversion always restarts from mText, the text last assigned through Text, so
         ' repeated switches never stack one conversion on another.
-        TB_Object.Text = mText
         ' Re-reads the codepage 1252 bytes of the text as codepage 949.
         TB_Object.Text = StringOperations.ByteArrayToTextString(StringOperations.TextStringToByteArray(mText, 1252), 949)
         mKorean = TB_Object.Text
