@@ -20,6 +20,7 @@ Public Class CMDParse
         Else
             If Not Line.Trim.StartsWith(IniCode) Then GoTo Exit_Funktion
         End If
+        Line = Line.Trim
 
         Select Case ValueType
 
@@ -233,7 +234,7 @@ Exit_Funktion:
         Dim ArrayLength As Integer
         If Index >= Bytes.Length Then Return _Output
 
-        Do Until Bytes(Lauf) = 0
+        Do Until Lauf >= Bytes.Length OrElse Bytes(Lauf) = 0
             Lauf += 1
         Loop
 
@@ -250,6 +251,7 @@ Exit_Funktion:
         Dim _Line As String = ""
         Dim _Found As Boolean = False
 
+        Try
         While Not SR.Peek = -1
             _Line = SR.ReadLine()
             If _Line.StartsWith("*MapRef ") Then
@@ -269,8 +271,10 @@ Exit_Funktion:
             End If
             myList.Add(_Line)
         End While
+        Finally
         SR.Close()
         SR.Dispose()
+        End Try
 
         If Not _Found Then myList.Add("*MapRef " & SerializeBase64(MapRef))
 
