@@ -132,7 +132,7 @@ Partial Public Class frm_Item
 
     Private Sub btn_Item_LogFile_Click(sender As Object, e As EventArgs)
         Dim frmViewLog As New frm_ViewLog(mItem._IsCorrupt)
-        frmViewLog.Show()
+        frmViewLog.ShowDialog()
         frmViewLog.Dispose()
     End Sub
 
@@ -266,7 +266,7 @@ Partial Public Class frm_Item
                             ' SelectedItem is written only while the field is not null. A null
                             ' field stays null.
                             If Not Object.Equals(fld.GetValue(mItem), Nothing) Then
-                                fld.SetValue(mItem, CB.SelectedItem)
+                                If CB.SelectedItem IsNot Nothing Then fld.SetValue(mItem, CB.SelectedItem)
 
                             Else
                                 CB.Text = "NULL"
