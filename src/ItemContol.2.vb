@@ -127,22 +127,22 @@ Partial Public Class ItemContol
         ' Color.FromArgb throws outside that range, so 300 becomes 255 and -5 becomes 0. CInt
         ' rounds halves to even, so 12.5 becomes 12.
         If IsNumeric(tb_Item_EffectColorRed.Text) Then
-            ColorRed = CInt(tb_Item_EffectColorRed.Text.Trim)
+            ColorRed = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorRed.Text.Trim))))
             If ColorRed > 255 Then ColorRed = 255
             If ColorRed < 0 Then ColorRed = 0
         End If
         If IsNumeric(tb_Item_EffectColorBlue.Text) Then
-            ColorBlue = CInt(tb_Item_EffectColorBlue.Text.Trim)
+            ColorBlue = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorBlue.Text.Trim))))
             If ColorBlue > 255 Then ColorBlue = 255
             If ColorBlue < 0 Then ColorBlue = 0
         End If
         If IsNumeric(tb_Item_EffectColorGreen.Text) Then
-            ColorGreen = CInt(tb_Item_EffectColorGreen.Text.Trim)
+            ColorGreen = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorGreen.Text.Trim))))
             If ColorGreen > 255 Then ColorGreen = 255
             If ColorGreen < 0 Then ColorGreen = 0
         End If
         If IsNumeric(tb_Item_EffectColorAlpha.Text) Then
-            ColorAlpha = CInt(tb_Item_EffectColorAlpha.Text.Trim)
+            ColorAlpha = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorAlpha.Text.Trim))))
             If ColorAlpha > 255 Then ColorAlpha = 255
             If ColorAlpha < 0 Then ColorAlpha = 0
         End If
@@ -158,7 +158,11 @@ Partial Public Class ItemContol
         Dim g As Graphics = Graphics.FromImage(b)
 
         g.FillRectangle(MyBrush, New Rectangle(0, 0, b.Width, b.Height))
+        g.Dispose()
+        MyBrush.Dispose()
+        Dim OldImage As Image = pb_GlowColor.Image
         pb_GlowColor.Image = b
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
 
 End Class
