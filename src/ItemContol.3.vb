@@ -127,7 +127,7 @@ Partial Public Class ItemContol
         End If
 
     End Sub
-    Private Sub frm_Item_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, TabControl1.DragEnter
+    Private Sub frm_Item_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, TabControl1.DragDrop
         Dim mItem As Items.Item = Nothing
         If (e.Data.GetDataPresent(GetType(Items.Item))) Then
             mItem = DirectCast(e.Data.GetData(GetType(Items.Item)), Items.Item)
