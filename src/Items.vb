@@ -422,7 +422,7 @@ Public Class Items
                     '*´ëÀÚ¿¬ 
                     If cmd.Trim.StartsWith("*´ëÀÚ¿¬ ") Then
                         Dim fieldData As Object() = {Nothing}
-                        If CMDParse.GetValue(cmd, "*´ëÀÚ¿¬ ", CMDParse.ValueType.AsBoolean, fieldData) Then
+                        If CMDParse.GetValue(cmd, "*´ëÀÚ¿¬ ", CMDParse.ValueType.AsNumber, fieldData) Then
                             ThisItem.sResistance_sITEMINFO_EARTHMin = CInt(fieldData(0))
                             If fieldData.Length > 1 Then ThisItem.sResistance_sITEMINFO_EARTHMax = CInt(fieldData(1))
                             If fieldData.Length > 2 Then Logfile.AddError(FileName, ThisItem, CountCommand, cmd, String.Format("Warning at sResistance_Earth commant <{0}> expected values 2, found values {1}", cmd, fieldData.Length), Logfile.ErrorType.Value_Warning)
@@ -433,7 +433,7 @@ Public Class Items
                     '*¹° 
                     If cmd.Trim.StartsWith("*¹° ") Then
                         Dim fieldData As Object() = {Nothing}
-                        If CMDParse.GetValue(cmd, "*¹° ", CMDParse.ValueType.AsBoolean, fieldData) Then
+                        If CMDParse.GetValue(cmd, "*¹° ", CMDParse.ValueType.AsNumber, fieldData) Then
                             ThisItem.sResistance_sITEMINFO_WATERMin = CInt(fieldData(0))
                             If fieldData.Length > 1 Then ThisItem.sResistance_sITEMINFO_WATERMax = CInt(fieldData(1))
                             If fieldData.Length > 2 Then Logfile.AddError(FileName, ThisItem, CountCommand, cmd, String.Format("Warning at sResistance_Water commant <{0}> expected values 2, found values {1}", cmd, fieldData.Length), Logfile.ErrorType.Value_Warning)
@@ -444,7 +444,7 @@ Public Class Items
                     '*¹Ù¶÷ 
                     If cmd.Trim.StartsWith("*¹Ù¶÷ ") Then
                         Dim fieldData As Object() = {Nothing}
-                        If CMDParse.GetValue(cmd, "*¹Ù¶÷ ", CMDParse.ValueType.AsBoolean, fieldData) Then
+                        If CMDParse.GetValue(cmd, "*¹Ù¶÷ ", CMDParse.ValueType.AsNumber, fieldData) Then
                             ThisItem.sResistance_sITEMINFO_WINDMin = CInt(fieldData(0))
                             If fieldData.Length > 1 Then ThisItem.sResistance_sITEMINFO_WINDMax = CInt(fieldData(1))
                             If fieldData.Length > 2 Then Logfile.AddError(FileName, ThisItem, CountCommand, cmd, String.Format("Warning at sResistance_Wind commant <{0}> expected values 2, found values {1}", cmd, fieldData.Length), Logfile.ErrorType.Value_Warning)
@@ -968,15 +968,17 @@ Public Class Items
     ''' template is read from disk once for every field of iniCodes.
     ''' </summary>
     Shared Function CheckItemBaseFile() As Boolean
-        CheckItemBaseFile = False
+        CheckItemBaseFile = True
         For Each deffield As System.Reflection.FieldInfo In (New iniCodes).GetType().GetFields
+            Dim FoundCmd As Boolean = False
             For Each cmd As String In GetBaseItem()
                 cmd = Regex.Replace(cmd, "[ \t]+", " ")
                 If cmd.StartsWith(deffield.GetValue(New iniCodes)) Then
-                    CheckItemBaseFile = True
+                    FoundCmd = True
                 End If
             Next
-            If CheckItemBaseFile = False Then
+            If FoundCmd = False Then
+                CheckItemBaseFile = False
                 Logfile.Write(String.Format("Error saving item! Cant find Command {0}(Name: {1} in BaseItem file! Please add this Command in BaseItem!", deffield.GetValue(New iniCodes), deffield.Name), Logfile.Priority.Message)
                 MessageBox.Show(String.Format("Error in saving item! No data changed in file!"), "Save item", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -1005,19 +1007,21 @@ Public Class Items
         ThisItem._FullTextFile = GetBaseItem()
         ' From here on _FullTextFile holds the template, and the lines read from the item file are
         ' gone from the item. On the early exit below the item is left holding the raw template.
-        Dim FoundAll As Boolean = False
+        Dim FoundAll As Boolean = True
         ' Every field of iniCodes is a required template command. The template, not the item, must
         ' contain all of them before anything is rebuilt.
         For Each deffield As System.Reflection.FieldInfo In (New iniCodes).GetType().GetFields
+            Dim FoundCmd As Boolean = False
             For Each cmd In ThisItem._FullTextFile
                 cmd = Regex.Replace(cmd, "[ \t]+", " ")
                 ' Exact case is required here, so '*name ' in the template would not count for
                 ' '*Name ', even though Parse accepts either case in item files.
                 If cmd.StartsWith(deffield.GetValue(New iniCodes)) Then
-                    FoundAll = True
+                    FoundCmd = True
                 End If
             Next
-            If FoundAll = False Then
+            If FoundCmd = False Then
+                FoundAll = False
                 ' Each missing command gets its own log line and its own message box.
                 Logfile.Write(String.Format("Error saving item {0}! Cant find Command {1}(Name: {2} in BaseItem file! Please add this Command in BaseItem!", ThisItem.FileName, deffield.GetValue(New iniCodes), deffield.Name), Logfile.Priority.Message)
                 MessageBox.Show(String.Format("Error in saving item! No data changed in file {0}! Please check the Logfile!", ThisItem.FileName), "Save item", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1258,15 +1262,15 @@ Public Class Items
             '        '******************************************************************************************************
             '        '       *JobItem_Lev_Life
             NewCommand = "**¶óÀÌÇÁÃß°¡ "
-            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Life, ThisItem.JobItem_Lev_DamageMax, ItemConfigFinal, GetType(iniCodes))
+            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Life, ItemConfigFinal, GetType(iniCodes))
             NewCommand = "**»ý¸í·ÂÃß°¡ "
-            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Life, ThisItem.JobItem_Lev_Mana, ItemConfigFinal, GetType(iniCodes))
+            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Life, ItemConfigFinal, GetType(iniCodes))
             '        '******************************************************************************************************
             '        '       *JobItem_Lev_Mana
             NewCommand = "**¸¶³ªÃß°¡ "
-            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Mana, ThisItem.JobItem_Lev_DamageMax, ItemConfigFinal, GetType(iniCodes))
+            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Mana, ItemConfigFinal, GetType(iniCodes))
             NewCommand = "**±â·ÂÃß°¡ "
-            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Mana, ThisItem.JobItem_Lev_DamageMax, ItemConfigFinal, GetType(iniCodes))
+            CMDParse.UpdateCommand(cmd, NewCommand, ThisItem.JobItem_Lev_Mana, ItemConfigFinal, GetType(iniCodes))
             '        '******************************************************************************************************
             '        '       *JobItem_Per_Life_Regen
             NewCommand = "**»ý¸í·ÂÀç»ý "
@@ -1424,7 +1428,9 @@ Public Class Items
         Next
         '###################################################################################################################################
         'SaveZhoon
-        ThisItem.ZhoonName.Save(Path.Combine(Variablen.PathOfItems, ThisItem.szNextFile))
+        If Not IsNothing(ThisItem.ZhoonName) AndAlso ThisItem.szNextFile IsNot Nothing Then
+            ThisItem.ZhoonName.Save(Path.Combine(Variablen.PathOfItems, ThisItem.szNextFile))
+        End If
         '###################################################################################################################################
         ThisItem._FullTextFile = ItemConfigFinal
         '###################################################################################################################################
@@ -1439,7 +1445,7 @@ Public Class Items
     ''' </summary>
     Shared Function SaveItemFile(ByVal ItemToSave As Item, _
                                  Optional ByVal CreateBackup As Boolean = True, Optional FileName As String = Nothing) As Boolean
-        Dim theSR As StreamWriter
+        Dim theSR As StreamWriter = Nothing
         SaveItemFile = False
 
         'Step 2 save data
@@ -1474,6 +1480,12 @@ Public Class Items
             SaveItemFile = True
 
         Catch ex As Exception
+            If theSR IsNot Nothing Then
+                Try
+                    theSR.Dispose()
+                Catch
+                End Try
+            End If
             Logfile.Write(String.Format("Error saving item {0}", ItemToSave.FileName), Logfile.Priority.Exception, ex)
             MessageBox.Show("Error saving item " & ItemToSave.FileName & vbNewLine & "Please check logfile!")
         End Try
