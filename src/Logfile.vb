@@ -109,24 +109,26 @@ Public Class Logfile
         '-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=
         Dim st As New StackTrace(True)
         MI = New MethodInfo
-        ' Frame indexes are fixed: 0 is this method, 1 is GetDateString, 2 is Write and 3 is
-        ' Write's caller, so 4 is one level above that. Called through AddError, it names the
-        ' method that called AddError. An added wrapper shifts the result, and on a stack shorter
-        ' than five frames GetFrame(4) returns Nothing.
-        Dim RefObj As System.Reflection.MethodBase = st.GetFrame(4).GetMethod()
+        ' The first frame whose method is not declared in Logfile is used, so the entry names the
+        ' method that called Write or AddError.
+        Dim idx As Integer = 1
+        Do While idx < st.FrameCount - 1 AndAlso st.GetFrame(idx).GetMethod().DeclaringType Is GetType(Logfile)
+            idx += 1
+        Loop
+        Dim RefObj As System.Reflection.MethodBase = st.GetFrame(idx).GetMethod()
         '-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=
         MI.Method = RefObj.Name
         MI.ClassName = RefObj.ReflectedType.Name
         MI.NamespaceName = RefObj.ReflectedType.Namespace
         '-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=-=
-        MI.File = st.GetFrame(4).GetFileName()
+        MI.File = st.GetFrame(idx).GetFileName()
         ' Line is 0 and File is Nothing when no symbol file supplies them.
-        MI.Line = st.GetFrame(4).GetFileLineNumber()
+        MI.Line = st.GetFrame(idx).GetFileLineNumber()
         MI.MethodCount = CStr(st.FrameCount)
 
         MI.Paramenters = "Paramenters: "
 
-        For Each P As System.Reflection.ParameterInfo In st.GetFrame(4).GetMethod.GetParameters
+        For Each P As System.Reflection.ParameterInfo In st.GetFrame(idx).GetMethod.GetParameters
             MI.Paramenters &= P.Name & " as " & P.ParameterType.ToString & " , "
         Next
 
@@ -195,6 +197,7 @@ Public Class Logfile
         ' The file is opened for appending and closed on every call, so each entry is flushed when
         ' Write returns.
         Dim Sw As New System.IO.StreamWriter(Pfad, True, System.Text.Encoding.GetEncoding(1252))
+        Try
         ' Writes one line per exception in the InnerException chain, outermost first; each line
         ' repeats Message and gets its own timestamp.
         If Not Object.Equals(ex, Nothing) Then
@@ -207,7 +210,9 @@ Public Class Logfile
             Sw.WriteLine(GetDateString() & " " & Message)
         End If
 
-        Sw.Close()
+        Finally
+            Sw.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Schreibt eine Fehlermeldung für das Pritator_File Logfile.
