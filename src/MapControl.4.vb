@@ -82,10 +82,11 @@ Partial Public Class MapControl
 
     Private Sub pb_SpawnPoints_MouseDown(sender As Object, e As MouseEventArgs) Handles pb_SpawnPoints.MouseDown, pb_NPC_Position.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            If Not ratioX.HasValue Or Not ratioY.HasValue Then Exit Sub
             Dim newX As Integer = MapRef.RefMapPoint1X + (e.X - MapRef.RefImagePoint1X) * ratioX
             Dim newY As Integer = MapRef.RefMapPoint1Z + (e.Y - MapRef.RefImagePoint1Y) * ratioY
             If sender Is pb_NPC_Position Then
-                If Not lb_Map_NPC.SelectedIndex = -1 Then
+                If Not lb_Map_NPC.SelectedIndex = -1 AndAlso TypeOf lb_Map_NPC.SelectedItem Is NPChar.NPC Then
                     'Not hold button...
                     Dim NPC As NPChar.NPC = lb_Map_NPC.SelectedItem
                     ' Inverse of the pixel-to-world formula, taken from the stored coordinates
@@ -120,7 +121,7 @@ Partial Public Class MapControl
                 End If
             End If
             If sender Is pb_SpawnPoints Then
-                If Not lb_SpawnPoints.SelectedIndex = -1 Then
+                If Not lb_SpawnPoints.SelectedIndex = -1 AndAlso TypeOf lb_SpawnPoints.SelectedItem Is SpawnPoint Then
                     'Not hold button...
                     Dim SpawnPoint As SpawnPoint = lb_SpawnPoints.SelectedItem
                     Dim x As Integer = (SpawnPoint.X + (MapRef.RefImagePoint1X * ratioX - MapRef.RefMapPoint1X)) / ratioX
