@@ -256,7 +256,7 @@ Public Class Monster
                                 ReturnMonster.Attack_SpeedMax = CSng(ThisValue(1))
                             End If
                             If ThisValue.Length > ThisValueCount Then
-                                ReturnMonster.Attack_SpeedMax = CInt(ThisValue(1))
+                                ReturnMonster.Attack_SpeedMax = CSng(ThisValue(1))
                                 Logfile.AddError(FileName, ReturnMonster, LineCount, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(Monster_Commands)), Line, ThisValueCount, ThisValue.Length), Logfile.ErrorType.Value_Warning)
                             End If
                         Else
@@ -1216,7 +1216,11 @@ Public Class Monster
         ThisMonster._FullTextFile = GetBaseMonster()
 
         Dim wasIn As Boolean = False
+        Dim AllCommandsIn As Boolean = True
         For Each CurCommand As System.Reflection.FieldInfo In GetType(Monster_Commands).GetFields
+            ' Only constants starting with "*" are command lines in the template.
+            If Not CStr(CurCommand.GetValue(GetType(Monster_Commands))).StartsWith("*") Then Continue For
+            wasIn = False
             For Each TextLine As String In ThisMonster._FullTextFile
                 ' Template lines are compared after collapsing whitespace, the same way Parse
                 ' compares file lines.
@@ -1226,13 +1230,14 @@ Public Class Monster
                 End If
             Next
             If Not wasIn Then
+                AllCommandsIn = False
                 Logfile.Write(String.Format("Error saving monster {0}! Cant find Command {1}(Name: {2} in BaseMonsterFile! Please add this Command in BaseMonsterFile!", ThisMonster.FileName, CurCommand.GetValue(GetType(Monster_Commands)), CurCommand.Name), Logfile.Priority.Message, Nothing)
                 MessageBox.Show(String.Format("Error in saving monster! No data changed in file {0}! Please check the Logfile!", ThisMonster.FileName), "Save monster", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Next
 
-        If Not wasIn Then
+        If Not AllCommandsIn Then
             Return False
         End If
 
@@ -1530,6 +1535,9 @@ Public Class Monster
                 ThisFloatValue = ThisMonster.wPlayClass2
                 If TextLine.StartsWith(ThisCommand) Then CMDParse.UpdateCommand(TextLine, ThisCommand, ThisFloatValue, NewTextFile, GetType(Monster_Commands))
 
+                ' MoveType and ExtraGold hold no field value, so their template lines are kept as they are.
+                If TextLine.StartsWith(Monster_Commands.MoveType) Or TextLine.StartsWith(Monster_Commands.ExtraGold) Then NewTextFile.Add(ThisMonster._FullTextFile(n))
+
             Else
                 NewTextFile.Add(TextLine)
             End If
@@ -1560,7 +1568,7 @@ Public Class Monster
     ''' </summary>
     Public Shared Function SaveMonsterFile(ByVal MonsterToSave As MonsterData, Optional ByVal CreateBackup As Boolean = True, Optional ByVal FileName As String = Nothing) As Boolean
         Dim RetVal As Boolean = False
-        Dim SWriter As StreamWriter
+        Dim SWriter As StreamWriter = Nothing
         Dim ThisMonsterLine As String
         ' For a String, comparing with Nothing is also True for "", so an empty name falls back to
         ' the monsters folder too.
@@ -1590,6 +1598,12 @@ Public Class Monster
             SWriter.Dispose()
             RetVal = True
         Catch ex As Exception
+            If SWriter IsNot Nothing Then
+                Try
+                    SWriter.Dispose()
+                Catch
+                End Try
+            End If
             Logfile.Write(String.Format("Error saving monster {0}", MonsterToSave.FileName), Logfile.Priority.Exception, ex)
             MessageBox.Show("Error saving monster " & MonsterToSave.FileName & vbNewLine & "Please check logfile!")
         End Try
@@ -1602,20 +1616,21 @@ Public Class Monster
     ''' matching line in the template. Only constants starting with "*" are searched for.
     ''' </summary>
     Shared Function CommandMissing() As Boolean
-        Dim RetVal As Boolean = True
+        Dim RetVal As Boolean = False
         Dim BaseMonster As List(Of String)
         BaseMonster = GetBaseMonster()
         For Each CurCommand As System.Reflection.FieldInfo In GetType(Monster_Commands).GetFields
-            RetVal = True
+            Dim Missing As Boolean = CurCommand.GetValue(GetType(Monster_Commands)).ToString.StartsWith("*")
             For Each TextLine As String In BaseMonster
                 TextLine = System.Text.RegularExpressions.Regex.Replace(TextLine, "[ \t]+", " ")
                 If CurCommand.GetValue(GetType(Monster_Commands)).ToString.StartsWith("*") Then
                     If TextLine.StartsWith(CStr(CurCommand.GetValue(GetType(Monster_Commands)))) Then
-                        RetVal = False
+                        Missing = False
                     End If
                 End If
             Next
-            If RetVal = True Then
+            If Missing Then
+                RetVal = True
                 MsgBox(CurCommand.Name)
             End If
         Next
