@@ -122,6 +122,9 @@ Public Class UC_DataViewer
 
     Private Sub CreateContexMenuColumnList()
 
+        If STM_Columns IsNot Nothing Then
+            STM_Columns.Dispose()
+        End If
         STM_Columns = New ContextMenuStrip
         Me.STM_Columns.Height = Me.DGV_DataViewer.Height
         Me.STM_Columns.Items.Clear()
@@ -299,7 +302,12 @@ Public Class UC_DataViewer
 
         If TypeOf (Obj) Is Monster.MonsterData Then
             Dim MonsterObj As Monster.MonsterData = Obj
-            Monster.SaveMonsterFile(MonsterObj, False, "e:\Monster.ini")
+            Using SFD As New SaveFileDialog
+                SFD.FileName = "Monster.ini"
+                If SFD.ShowDialog() = DialogResult.OK Then
+                    Monster.SaveMonsterFile(MonsterObj, False, SFD.FileName)
+                End If
+            End Using
         ElseIf TypeOf (Obj) Is Items.Item Then
 
             Exit Sub
@@ -372,6 +380,12 @@ Public Class UC_DataViewer
         CMS.Items.Add(ts_Open)
         CMS.Items.Add(ts_SaveAs)
 
+        ' The previous menu no longer holds the shared items, so it can be released.
+        If CMS_Last IsNot Nothing Then
+            CMS_Last.Dispose()
+        End If
+        CMS_Last = CMS
+
         ' Removing before adding keeps exactly one handler per item, however many right-clicks
         ' build a menu.
         RemoveHandler ts_Open.Click, AddressOf Click_ts
@@ -395,6 +409,8 @@ Public Class UC_DataViewer
         End If
 
     End Sub
+
+    Private CMS_Last As ContextMenuStrip
 
     Dim ts_Open As New ToolStripMenuItem("Open")
     Dim ts_SaveAs As New ToolStripMenuItem("Save as")
