@@ -2,10 +2,10 @@ Imports System.Collections.Generic
 
 Public Class frm_Map
     ''' <summary>
-    ''' Maps each loaded text box to the text it showed when the map was loaded. Because the
-    ''' dictionary is Shared, every open map window uses the same one.
+    ''' Maps each loaded text box to the text it showed when the map was loaded. Each map window
+    ''' has its own.
     ''' </summary>
-    Public Shared CompareMaps As New Dictionary(Of Control, Object)
+    Public CompareMaps As New Dictionary(Of Control, Object)
     Dim mMap As Map.MapData
     ''' <summary>
     ''' Set by grid drops and grid edits. Text box edits are detected separately by comparing
@@ -42,8 +42,7 @@ Public Class frm_Map
 
 
     Private Sub ZeigeMap()
-        ' Clearing here means CompareMaps.Add below cannot hit a duplicate key. It also drops
-        ' entries recorded by any other open map window.
+        ' Clearing here means CompareMaps.Add below cannot hit a duplicate key.
         CompareMaps.Clear()
 
         Dim tmpControlList As New List(Of Control)
@@ -227,10 +226,11 @@ Public Class frm_Map
             Dim loc As DataGridView.HitTestInfo
             loc = dgv_MapBoss.HitTest(mouseloc.X, mouseloc.Y)
             ' This must accept the same columns as the DragOver handler. A drop outside any column
-            ' adds a new boss row without guards. A drop on column 0 or 1 overwrites that cell.
+            ' or row adds a new boss row without guards. A drop on a cell of column 0 or 1
+            ' overwrites that cell.
             If loc.ColumnIndex = 0 Or loc.ColumnIndex = 1 Or loc.ColumnIndex < 0 Then
                 e.Effect = DragDropEffects.Move
-                If loc.ColumnIndex < 0 Then
+                If loc.ColumnIndex < 0 OrElse loc.RowIndex < 0 Then
                     dgv_MapBoss.Rows.Add(ListItem.Tag, Nothing)
                     MapsAreDirty = True
                 Else
