@@ -3,7 +3,7 @@ Partial Public Class MapControl
 
     Private WithEvents ms_Spawn As ContextMenu 'ms
     Private WithEvents ms_NPC As ContextMenu
-    Public Shared CompareMaps As New Generic.Dictionary(Of Control, Object)
+    Public CompareMaps As New Generic.Dictionary(Of Control, Object)
 
 
     Default Public ReadOnly Property EmptySpawnFlag(ByVal index As Integer) As String
@@ -198,10 +198,9 @@ Partial Public Class MapControl
                                 ' A field holding Nothing shows the text "NULL".
                                 tb.Text = "NULL"
                             End If
-                            ' CompareMaps is shared by all instances and is cleared on every
-                            ' ShowMap, so it only holds the text each box showed for the map
-                            ' loaded last.
-                            MapControl.CompareMaps.Add(tb, tb.Text)
+                            ' CompareMaps is cleared on every ShowMap, so it only holds the text
+                            ' each box showed for the map loaded last.
+                            CompareMaps.Add(tb, tb.Text)
 
                         End If
                     End If
