@@ -29,24 +29,24 @@ Partial Public Class frm_Item
         If IsNumeric(tb_Item_EffectColorRed.Text) Then
             ' CInt rounds a fractional entry to the nearest even integer, so "12.5" gives 12 and
             ' "13.5" gives 14.
-            R = CInt(tb_Item_EffectColorRed.Text.Trim())
+            R = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorRed.Text.Trim()))))
             ' Color.FromArgb throws for components outside 0–255, so each value is clamped first:
             ' 300 becomes 255 and -5 becomes 0.
             If R > 255 Then R = 255
             If R < 0 Then R = 0
         End If
         If IsNumeric(tb_Item_EffectColorBlue.Text) Then
-            B = CInt(tb_Item_EffectColorBlue.Text.Trim())
+            B = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorBlue.Text.Trim()))))
             If B > 255 Then B = 255
             If B < 0 Then B = 0
         End If
         If IsNumeric(tb_Item_EffectColorGreen.Text) Then
-            G = CInt(tb_Item_EffectColorGreen.Text.Trim())
+            G = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorGreen.Text.Trim()))))
             If G > 255 Then G = 255
             If G < 0 Then G = 0
         End If
         If IsNumeric(tb_Item_EffectColorAlpha.Text) Then
-            A = CInt(tb_Item_EffectColorAlpha.Text.Trim())
+            A = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorAlpha.Text.Trim()))))
             If A > 255 Then A = 255
             If A < 0 Then A = 0
         End If
@@ -62,7 +62,11 @@ Partial Public Class frm_Item
         Dim gl_bm As New Bitmap(pb_GlowColor.Width, pb_GlowColor.Height)
         Dim Leinwand As Graphics = Graphics.FromImage(gl_bm)
         Leinwand.FillRectangle(solid_brush, New Rectangle(0, 0, gl_bm.Width, gl_bm.Height))
+        Leinwand.Dispose()
+        solid_brush.Dispose()
+        Dim OldImage As Image = pb_GlowColor.Image
         pb_GlowColor.Image = gl_bm
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
     End Sub
 End Class
