@@ -1062,7 +1062,7 @@ Public Class NPChar
                 Command = "*²ÎÀÌÁö·Õ"
                 CMDParse.UpdateCommand(line, Command, ThisNPC.WowEvent, ToR, GetType(NPChar.NPC_Commands))
             Next index
-            ThisNPC.ZhoonName.Save(System.IO.Path.Combine(Variablen.PathOfNPC, ThisNPC.ZhoonPath))
+            If ThisNPC.ZhoonPath IsNot Nothing Then ThisNPC.ZhoonName.Save(System.IO.Path.Combine(Variablen.PathOfNPC, ThisNPC.ZhoonPath))
             ThisNPC._FullTextFile = ToR
         End If
         Return RetVal
