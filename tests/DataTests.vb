@@ -25,6 +25,16 @@ Public Class DataTests
         Assert.Equal("Long Sword", Again.ZhoonName.J_Name)
         Dim Comments = Lines(Path.Combine(Variablen.PathOfItems, "WA101.txt")).Where(Function(Line) Line.StartsWith("//")).ToList
         Assert.Equal(Comments.Distinct.Count, Comments.Count)
+
+        Dim Ring As String = Path.Combine(Variablen.PathOfItems, "OR101.txt")
+        File.WriteAllLines(Ring, {"*ÄÚµå " & vbTab & "OR101", "*´ëÀÚ¿¬ " & vbTab & "10 20", "**°ø°Ý·Â " & vbTab & "3 7", "**¶óÀÌÇÁÃß°¡ " & vbTab & "15"}, Text.Encoding.GetEncoding(1252))
+        Dim Nameless As Items.Item = New Items().Load(Ring)
+        Assert.True(Items.UpdateItemTextFile(Nameless))
+        Assert.True(Items.SaveItemFile(Nameless))
+        Dim Saved As Items.Item = New Items().Load(Ring)
+        Assert.Equal(10, Saved.sResistance_sITEMINFO_EARTHMin)
+        Assert.Equal(20, Saved.sResistance_sITEMINFO_EARTHMax)
+        Assert.Contains("**¶óÀÌÇÁÃß°¡ " & vbTab & vbTab & "15", Lines(Ring))
     End Sub
 
     <Fact>
@@ -110,6 +120,13 @@ Public Class DataTests
         Assert.Equal({"DA101"}, Again._SellDefenceItem)
         Assert.Equal({"Welcome!"}, Again.ZhoonName.J_Chat)
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfNPC, "PriTaTor_Backup")))
+
+        Dim Guard As String = Path.Combine(Variablen.PathOfNPC, "npc02.npc")
+        File.WriteAllLines(Guard, {"*Name " & vbTab & Chr(34) & "Guard" & Chr(34), "*·¹º§ " & vbTab & "3"}, Text.Encoding.GetEncoding(1252))
+        Dim Nameless As NPChar.NPC = NPChar.Load(Guard)
+        Nameless.Level = 4
+        Assert.Empty(Answering(DialogResult.OK, Sub() Assert.True(NPChar.SaveNPCFile(Nameless))))
+        Assert.Equal(4, NPChar.Load(Guard).Level)
     End Sub
 
     <Fact>
