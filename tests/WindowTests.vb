@@ -297,8 +297,11 @@ Public Class WindowTests
     Public Sub MapEditorShowsTheMapAndSavesItsGridsAndSpawnPoints()
         Sample.Load()
         Dim Field As Map.MapData = Variablen.DataTable_Map.Rows(0)("Object")
+        Dim Other As New frm_Map_New(Field)
+        Other.MapControl1.tb_Map_OpenLimit.Text = "8"
         Dim Window As New frm_Map_New(Field)
         Dim Editor As MapControl = Window.MapControl1
+        Assert.Equal({"Save Map field01.spm ?"}, Answering(DialogResult.No, Sub() Other.Close()))
         Assert.Equal("field01.spm", Window.Text)
         Assert.Equal("40", Editor.tb_Map_LimitMax.Text)
         Assert.Equal("hopy", Editor.dgv_MapMonster.Rows(0).Cells(0).Value)
@@ -309,6 +312,8 @@ Public Class WindowTests
         Assert.Equal("Merchant", DirectCast(Editor.lb_Map_NPC.Items(0), NPChar.NPC).szName)
         Assert.Equal(100, Editor.lb_Map_NPC.Items.Count)
 
+        Editor.lb_SpawnPoints.SelectedIndex = 0
+        Raise(Editor.pb_SpawnPoints, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
         Raise(Editor.dgv_MapMonster, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetMonsterByMonsterName("bargon")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Editor.tb_Map_OpenLimit.Text = "7"
         Editor.lb_SpawnPoints.Items(0) = New MapControl.SpawnPoint With {.Status = 1, .X = 1234, .Z = -55, .Index = 1}
