@@ -206,7 +206,7 @@ Partial Class MapControl
         '
         Me.tb_Map_FileName.Location = New System.Drawing.Point(279, 17)
         Me.tb_Map_FileName.Name = "tb_Map_FileName"
-        Me.tb_Map_FileName.Size = New System.Drawing.Size(offset_NPC_NPC, 20)
+        Me.tb_Map_FileName.Size = New System.Drawing.Size(104, 20)
         Me.tb_Map_FileName.TabIndex = 58
         '
         'tb_Map_AppearingIntervallMax
@@ -252,7 +252,7 @@ Partial Class MapControl
         '
         Me.tb_Map_OpenLimit.Location = New System.Drawing.Point(279, 43)
         Me.tb_Map_OpenLimit.Name = "tb_Map_OpenLimit"
-        Me.tb_Map_OpenLimit.Size = New System.Drawing.Size(offset_NPC_NPC, 20)
+        Me.tb_Map_OpenLimit.Size = New System.Drawing.Size(104, 20)
         Me.tb_Map_OpenLimit.TabIndex = 53
         '
         'Label98
@@ -339,7 +339,7 @@ Partial Class MapControl
         Me.gb_Spawn_Coordinates.Location = New System.Drawing.Point(177, 39)
         Me.gb_Spawn_Coordinates.Name = "gb_Spawn_Coordinates"
         Me.gb_Spawn_Coordinates.Size = New System.Drawing.Size(168, 41)
-        Me.gb_Spawn_Coordinates.TabIndex = offset_NPC_NPC
+        Me.gb_Spawn_Coordinates.TabIndex = 104
         Me.gb_Spawn_Coordinates.TabStop = False
         Me.gb_Spawn_Coordinates.Text = "Spawmpoints coordinates"
         '
@@ -519,7 +519,7 @@ Partial Class MapControl
         '
         Me.tb_NPC_spc_NPC_Position_X.Location = New System.Drawing.Point(43, 39)
         Me.tb_NPC_spc_NPC_Position_X.Name = "tb_NPC_spc_NPC_Position_X"
-        Me.tb_NPC_spc_NPC_Position_X.Size = New System.Drawing.Size(offset_NPC_Char, 20)
+        Me.tb_NPC_spc_NPC_Position_X.Size = New System.Drawing.Size(40, 20)
         Me.tb_NPC_spc_NPC_Position_X.TabIndex = 92
         Me.tb_NPC_spc_NPC_Position_X.Text = "0"
         '
@@ -527,7 +527,7 @@ Partial Class MapControl
         '
         Me.tb_NPC_spc_NPC_Position_Y.Location = New System.Drawing.Point(112, 13)
         Me.tb_NPC_spc_NPC_Position_Y.Name = "tb_NPC_spc_NPC_Position_Y"
-        Me.tb_NPC_spc_NPC_Position_Y.Size = New System.Drawing.Size(offset_NPC_Char, 20)
+        Me.tb_NPC_spc_NPC_Position_Y.Size = New System.Drawing.Size(40, 20)
         Me.tb_NPC_spc_NPC_Position_Y.TabIndex = 93
         Me.tb_NPC_spc_NPC_Position_Y.Text = "0"
         '
@@ -535,7 +535,7 @@ Partial Class MapControl
         '
         Me.tb_NPC_spc_NPC_Position_Z.Location = New System.Drawing.Point(112, 39)
         Me.tb_NPC_spc_NPC_Position_Z.Name = "tb_NPC_spc_NPC_Position_Z"
-        Me.tb_NPC_spc_NPC_Position_Z.Size = New System.Drawing.Size(offset_NPC_Char, 20)
+        Me.tb_NPC_spc_NPC_Position_Z.Size = New System.Drawing.Size(40, 20)
         Me.tb_NPC_spc_NPC_Position_Z.TabIndex = 94
         Me.tb_NPC_spc_NPC_Position_Z.Text = "0"
         '
@@ -543,7 +543,7 @@ Partial Class MapControl
         '
         Me.tb_NPC_spc_NPC_Angle.Location = New System.Drawing.Point(43, 13)
         Me.tb_NPC_spc_NPC_Angle.Name = "tb_NPC_spc_NPC_Angle"
-        Me.tb_NPC_spc_NPC_Angle.Size = New System.Drawing.Size(offset_NPC_Char, 20)
+        Me.tb_NPC_spc_NPC_Angle.Size = New System.Drawing.Size(40, 20)
         Me.tb_NPC_spc_NPC_Angle.TabIndex = 98
         Me.tb_NPC_spc_NPC_Angle.Text = "0"
         '
@@ -590,7 +590,7 @@ Partial Class MapControl
         Me.pb_NPC_Position.Location = New System.Drawing.Point(177, 99)
         Me.pb_NPC_Position.Name = "pb_NPC_Position"
         Me.pb_NPC_Position.Size = New System.Drawing.Size(512, 512)
-        Me.pb_NPC_Position.TabIndex = offset_NPC_NPC
+        Me.pb_NPC_Position.TabIndex = 104
         Me.pb_NPC_Position.TabStop = False
         '
         'tp_File
@@ -756,7 +756,7 @@ Partial Class MapControl
         Me.tb_Image_ReferenceP1X.Location = New System.Drawing.Point(66, 67)
         Me.tb_Image_ReferenceP1X.Name = "tb_Image_ReferenceP1X"
         Me.tb_Image_ReferenceP1X.Size = New System.Drawing.Size(64, 20)
-        Me.tb_Image_ReferenceP1X.TabIndex = offset_NPC_NPC
+        Me.tb_Image_ReferenceP1X.TabIndex = 104
         Me.tb_Image_ReferenceP1X.Text = "0"
         '
         'Label4
