@@ -270,7 +270,7 @@ Partial Public Class MapControl
             ' other value lists an <empty> entry in its place.
             If BitConverter.ToInt32(_Map._SpawnCharacters, offset) = offset_NPCLength Then
 
-                Array.Copy(_Map._SpawnCharacters, offset + 4, temp, 0, 4)
+                Array.Copy(_Map._SpawnCharacters, offset + offset_NPC_Activ, temp, 0, 4)
                 ' Any value other than NPC_Active, including zero, marks the NPC inactive.
                 If BitConverter.ToInt32(temp, 0) = NPC_Active Then
                     spc_NPC.spc_Active = True
@@ -281,7 +281,7 @@ Partial Public Class MapControl
                 ' Array.Resize only sets the buffer size. Each following Array.Copy fills the
                 ' whole buffer, so nothing from the previous field is left over.
                 Array.Resize(temp, 32)
-                Array.Copy(_Map._SpawnCharacters, offset + 8, temp, 0, 32)
+                Array.Copy(_Map._SpawnCharacters, offset + offset_NPC_Name, temp, 0, 32)
                 spc_NPC.spc_NPCName = CMDParse.GetStringFromBytes(temp, 0)
 
                 Array.Resize(temp, 64)
