@@ -119,7 +119,7 @@ Partial Public Class ItemContol
         Next
 
     End Sub
-    Private Sub frm_Item_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter, TabControl1.DragEnter
+    Private Sub ItemContol_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter, TabControl1.DragEnter
         Dim mItem As Items.Item = Nothing
         If (e.Data.GetDataPresent(GetType(Items.Item))) Then
             mItem = DirectCast(e.Data.GetData(GetType(Items.Item)), Items.Item)
@@ -127,7 +127,7 @@ Partial Public Class ItemContol
         End If
 
     End Sub
-    Private Sub frm_Item_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, TabControl1.DragDrop
+    Private Sub ItemContol_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, TabControl1.DragDrop
         Dim mItem As Items.Item = Nothing
         If (e.Data.GetDataPresent(GetType(Items.Item))) Then
             mItem = DirectCast(e.Data.GetData(GetType(Items.Item)), Items.Item)
@@ -195,15 +195,15 @@ Partial Public Class ItemContol
         If AnyChanced(CompareItem) OrElse TextEdited Then
             ' While the dialog is open, focus returning to the panel would raise Enter and reload
             ' the item through Initialize.
-            RemoveHandler Me.Enter, AddressOf frm_Item_Enter
+            RemoveHandler Me.Enter, AddressOf ItemContol_Enter
             If MessageBox.Show(String.Format("Save Item {0} ?", _SelectedItem.FileName), "Save Changes?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 UpdateItem()
             End If
-            AddHandler Me.Enter, AddressOf frm_Item_Enter
+            AddHandler Me.Enter, AddressOf ItemContol_Enter
         End If
     End Sub
 
-    Private Sub frm_Item_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Enter
+    Private Sub ItemContol_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Enter
         Initialize(_SelectedItem)
     End Sub
 

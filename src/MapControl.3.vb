@@ -80,7 +80,7 @@ Partial Public Class MapControl
     Public Sub SaveMap()
         ' The Enter handler is detached while the save prompt is open, so focus returning from the
         ' MessageBox does not trigger it.
-        RemoveHandler MyBase.Enter, AddressOf frm_Item_Enter
+        RemoveHandler MyBase.Enter, AddressOf MapControl_Enter
         If (AnyChanced(CompareMaps) Or MapIsDirty) Then
             If MessageBox.Show(String.Format("Save Map {0} ?", _Map.FileName), "Save Changes?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Call UpdateMap()
@@ -89,10 +89,10 @@ Partial Public Class MapControl
         End If
         ' The flag is cleared whether the user answered Yes or No.
         MapIsDirty = False
-        AddHandler MyBase.Enter, AddressOf frm_Item_Enter
+        AddHandler MyBase.Enter, AddressOf MapControl_Enter
     End Sub
 
-    Private Sub frm_Item_Enter(sender As Object, e As EventArgs) Handles Me.Enter
+    Private Sub MapControl_Enter(sender As Object, e As EventArgs) Handles Me.Enter
     End Sub
 
     Public Sub UpdateMap()

@@ -68,7 +68,7 @@ Partial Public Class MonsterControl
     Public Sub SaveMonster()
         ' The Enter handler is detached while the dialog is open, so focus returning to the panel
         ' cannot reload the monster in the middle of the save.
-        RemoveHandler Me.Enter, AddressOf frm_Item_Enter
+        RemoveHandler Me.Enter, AddressOf MonsterControl_Enter
         ' Or evaluates both sides, so AnyChanced always runs.
         If AnyChanced(CompareMonster) Or CellChanged Then
             If MessageBox.Show(String.Format("Save Monster {0} ?", _SelectedMonster.FileName), "Save Changes?",
@@ -77,10 +77,10 @@ Partial Public Class MonsterControl
                 InitialisizeMonster()
             End If
         End If
-        AddHandler Me.Enter, AddressOf frm_Item_Enter
+        AddHandler Me.Enter, AddressOf MonsterControl_Enter
     End Sub
 
-    Private Sub frm_Item_Enter(sender As Object, e As EventArgs)
+    Private Sub MonsterControl_Enter(sender As Object, e As EventArgs)
         InitialisizeMonster()
     End Sub
 
