@@ -277,7 +277,7 @@ Partial Public Class MapControl
         End If
     End Sub
 
-    Private Sub pb_MapReference_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pb_MapReference.MouseDown
+    Private Sub pb_MapReference_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pb_MapReference.MouseDown
         If My.Computer.Keyboard.CtrlKeyDown Then
             If Not MapRefPoint2 Then
                 tb_Image_ReferenceP1X.Text = e.X.ToString

@@ -331,7 +331,7 @@ Public Class UC_DataViewer
         _MouseDown = True
     End Sub
 
-    Private Sub DGV_DataViewer_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DGV_DataViewer.CellMouseDown
+    Private Sub DGV_DataViewer_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DGV_DataViewer.CellMouseDown
         If e.RowIndex = -1 Then
             Exit Sub
         End If

@@ -122,7 +122,7 @@ Public Class frm_Map
         End With
     End Sub
 
-    Private Sub LV_Monsters_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles lv_Map_Monster.ItemDrag
+    Private Sub lv_Map_Monster_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles lv_Map_Monster.ItemDrag
         Dim List = DirectCast(sender, ListView)
         ' The item is stored under the ListViewItem type name. Every drop handler reads it back
         ' with that same key.
@@ -246,7 +246,7 @@ Public Class frm_Map
     ''' This handles DragOver rather than DragEnter, so the allowed effect is updated as the pointer
     ''' moves across columns.
     ''' </summary>
-    Private Sub dgv_MapBoss_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgv_MapBoss.DragOver
+    Private Sub dgv_MapBoss_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgv_MapBoss.DragOver
         Dim ListItem As ListViewItem = e.Data.GetData(GetType(ListViewItem).FullName)
 
         If ListItem IsNot Nothing AndAlso TypeOf ListItem.Tag Is Monster.MonsterData Then

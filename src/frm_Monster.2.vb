@@ -66,7 +66,7 @@ Partial Public Class frm_Monster
     ''' Handles both Click and KeyUp, so the status follows the caret whether it was moved by mouse
     ''' or keyboard; KeyUp fires after the key has moved it.
     ''' </summary>
-    Private Sub TextBox1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tb_MonsterFile.Click, tb_MonsterFile.KeyUp
+    Private Sub tb_MonsterFile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tb_MonsterFile.Click, tb_MonsterFile.KeyUp
 
         Dim CurrIndex As Integer = tb_MonsterFile.SelectionStart
         ' The line is counted from the line feeds before the caret; Mono's GetLineFromCharIndex
