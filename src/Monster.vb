@@ -1040,7 +1040,7 @@ Public Class Monster
                     If Line.Trim.StartsWith(ThisCommand) Then
                         Dim ThisValue() As Object = {Nothing}
                         If CMDParse.GetValue(Line, ThisCommand, CMDParse.ValueType.AsBoolean, ThisValue, False) Then
-                            ReturnMonster.wPlayClass = CBool(CStr(ThisValue(0)))
+                            ReturnMonster.wPlayClass = CBool(ThisValue(0))
                             If ThisValue.Length > ThisValueCount Then
                                 Logfile.AddError(FileName, ReturnMonster, LineCount, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(Monster_Commands)), Line, ThisValueCount, ThisValue.Length), Logfile.ErrorType.Value_Warning)
                             End If
@@ -1054,7 +1054,7 @@ Public Class Monster
                     If Line.Trim.StartsWith(ThisCommand) Then
                         Dim ThisValue() As Object = {Nothing}
                         If CMDParse.GetValue(Line, ThisCommand, CMDParse.ValueType.AsNumber, ThisValue, False) Then
-                            ReturnMonster.wPlayClass2 = CSng(CStr(ThisValue(0)))
+                            ReturnMonster.wPlayClass2 = CSng(ThisValue(0))
                             If ThisValue.Length > ThisValueCount Then
                                 Logfile.AddError(FileName, ReturnMonster, LineCount, Line, String.Format("Warning at {0} command <{1}> expected values {2}, found values {3}", CMDParse.GetCommandName(Line, GetType(Monster_Commands)), Line, ThisValueCount, ThisValue.Length), Logfile.ErrorType.Value_Warning)
                             End If
