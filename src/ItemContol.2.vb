@@ -128,23 +128,15 @@ Partial Public Class ItemContol
         ' rounds halves to even, so 12.5 becomes 12.
         If IsNumeric(tb_Item_EffectColorRed.Text) Then
             ColorRed = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorRed.Text.Trim))))
-            If ColorRed > 255 Then ColorRed = 255
-            If ColorRed < 0 Then ColorRed = 0
         End If
         If IsNumeric(tb_Item_EffectColorBlue.Text) Then
             ColorBlue = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorBlue.Text.Trim))))
-            If ColorBlue > 255 Then ColorBlue = 255
-            If ColorBlue < 0 Then ColorBlue = 0
         End If
         If IsNumeric(tb_Item_EffectColorGreen.Text) Then
             ColorGreen = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorGreen.Text.Trim))))
-            If ColorGreen > 255 Then ColorGreen = 255
-            If ColorGreen < 0 Then ColorGreen = 0
         End If
         If IsNumeric(tb_Item_EffectColorAlpha.Text) Then
             ColorAlpha = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorAlpha.Text.Trim))))
-            If ColorAlpha > 255 Then ColorAlpha = 255
-            If ColorAlpha < 0 Then ColorAlpha = 0
         End If
 
         ' The box holds transparency, not opacity, so it is inverted: 0 gives a fully opaque

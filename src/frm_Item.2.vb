@@ -27,28 +27,19 @@ Partial Public Class frm_Item
         Dim A As Integer = 0
 
         If IsNumeric(tb_Item_EffectColorRed.Text) Then
-            ' CInt rounds a fractional entry to the nearest even integer, so "12.5" gives 12 and
-            ' "13.5" gives 14.
-            R = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorRed.Text.Trim()))))
             ' Color.FromArgb throws for components outside 0–255, so each value is clamped first:
-            ' 300 becomes 255 and -5 becomes 0.
-            If R > 255 Then R = 255
-            If R < 0 Then R = 0
+            ' 300 becomes 255 and -5 becomes 0. CInt rounds a fractional entry to the nearest even
+            ' integer, so "12.5" gives 12 and "13.5" gives 14.
+            R = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorRed.Text.Trim()))))
         End If
         If IsNumeric(tb_Item_EffectColorBlue.Text) Then
             B = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorBlue.Text.Trim()))))
-            If B > 255 Then B = 255
-            If B < 0 Then B = 0
         End If
         If IsNumeric(tb_Item_EffectColorGreen.Text) Then
             G = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorGreen.Text.Trim()))))
-            If G > 255 Then G = 255
-            If G < 0 Then G = 0
         End If
         If IsNumeric(tb_Item_EffectColorAlpha.Text) Then
             A = CInt(Math.Max(0, Math.Min(255, CDbl(tb_Item_EffectColorAlpha.Text.Trim()))))
-            If A > 255 Then A = 255
-            If A < 0 Then A = 0
         End If
 
         ' The entered alpha is inverted, so 0 draws fully opaque and 255 fully transparent. For
