@@ -339,10 +339,25 @@ Exit_Funktion:
 
         Dim memStream As MemoryStream = New MemoryStream(byteArray, 0, byteArray.Length)
         Dim binForm As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        binForm.Binder = New MapReferenceBinder
         Dim o As Object
         o = binForm.Deserialize(memStream)
 
         Return o
     End Function
+
+    ''' <summary>
+    ''' Lets the settings' *MapRef lines bring back a map reference and nothing else: any other
+    ''' type in the stream throws.
+    ''' </summary>
+    Private Class MapReferenceBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            For Each Allowed As Type In {GetType(MapControl.MapReference), GetType(Int32?)}
+                If typeName = Allowed.FullName Then Return Allowed
+            Next
+            Throw New System.Runtime.Serialization.SerializationException("Type not allowed in a map reference: " & typeName)
+        End Function
+    End Class
 
 End Class
