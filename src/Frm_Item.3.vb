@@ -227,27 +227,32 @@ Partial Public Class frm_Item
                                             Exit Select
                                         End If
                                         Dim Handled As Boolean = False
-                                        If fld.FieldType.AssemblyQualifiedName.Contains("[System.Single") Then
-                                            ' The text is parsed as Double and then narrowed to
-                                            ' Single.
-                                            Dim value As Single? = tb.Text.GetValueOrNull(Of Double)
-                                            fld.SetValue(mItem, value)
-                                            Handled = True
-                                        End If
+                                        ' A decimal or an out-of-range number for a whole-number field does not
+                                        ' convert; the field keeps its old value and the message below says so.
+                                        Try
+                                            If fld.FieldType.AssemblyQualifiedName.Contains("[System.Single") Then
+                                                ' The text is parsed as Double and then narrowed to
+                                                ' Single.
+                                                Dim value As Single? = tb.Text.GetValueOrNull(Of Double)
+                                                fld.SetValue(mItem, value)
+                                                Handled = True
+                                            End If
 
-                                        If fld.FieldType.AssemblyQualifiedName.Contains("[System.Int64") Then
-                                            Dim value As Int64? = tb.Text.GetValueOrNull(Of Int64)
-                                            fld.SetValue(mItem, value)
-                                            Handled = True
-                                        End If
-                                        If fld.FieldType.AssemblyQualifiedName.Contains("[System.Int32") Then
-                                            Dim value As Int32? = tb.Text.GetValueOrNull(Of Int32)
-                                            fld.SetValue(mItem, value)
-                                            Handled = True
-                                        End If
+                                            If fld.FieldType.AssemblyQualifiedName.Contains("[System.Int64") Then
+                                                Dim value As Int64? = tb.Text.GetValueOrNull(Of Int64)
+                                                fld.SetValue(mItem, value)
+                                                Handled = True
+                                            End If
+                                            If fld.FieldType.AssemblyQualifiedName.Contains("[System.Int32") Then
+                                                Dim value As Int32? = tb.Text.GetValueOrNull(Of Int32)
+                                                fld.SetValue(mItem, value)
+                                                Handled = True
+                                            End If
+                                        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException
+                                        End Try
 
-                                        ' Nullable types other than Single and Int64 are not
-                                        ' written.
+                                        ' Nullable types other than Single, Int64 and Int32, and text
+                                        ' that does not convert, are not written.
                                         If Not Handled Then MsgBox(fld.Name & " was not saved because error in handling values!")
                                     ' Text boxes bound to fields of any other type are not written
                                     ' back.
@@ -263,9 +268,9 @@ Partial Public Class frm_Item
 
                         If TypeOf ctrl Is ComboBox Then
                             Dim CB = DirectCast(ctrl, ComboBox)
-                            ' SelectedItem is written only while the field is not null. A null
-                            ' field stays null.
-                            If Not Object.Equals(fld.GetValue(mItem), Nothing) Then
+                            ' SelectedItem is written once there is one. A null field with
+                            ' nothing picked stays null.
+                            If Not Object.Equals(fld.GetValue(mItem), Nothing) OrElse CB.SelectedItem IsNot Nothing Then
                                 If CB.SelectedItem IsNot Nothing Then fld.SetValue(mItem, CB.SelectedItem)
 
                             Else

@@ -241,24 +241,29 @@ Public Class Variablen
                                             MessageBox.Show("Variable '" & Field.Name & "' must be of type number!" & vbNewLine & "'" & Field.Name & "' will not be set/updated!", "Warning updating '" & Field.Name & "' !", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                         Else
                                             Dim SetOfValueWasMade As Boolean = False
-                                            'Tests : Works know only nullable of single,Int64,int32
-                                            If Field.FieldType.AssemblyQualifiedName.Contains("[System.Single") Then
-                                                ' A Single? field is parsed as Double and then
-                                                ' narrowed to Single.
-                                                Dim value As Single? = TXTB.Text.GetValueOrNull(Of Double)()
-                                                Field.SetValue(Obj, value)
-                                                SetOfValueWasMade = True
-                                            End If
-                                            If Field.FieldType.AssemblyQualifiedName.Contains("[System.Int64") Then
-                                                Dim value As Int64? = TXTB.Text.GetValueOrNull(Of Int64)()
-                                                Field.SetValue(Obj, value)
-                                                SetOfValueWasMade = True
-                                            End If
-                                            If Field.FieldType.AssemblyQualifiedName.Contains("[System.Int32") Then
-                                                Dim value As Int32? = TXTB.Text.GetValueOrNull(Of Int32)()
-                                                Field.SetValue(Obj, value)
-                                                SetOfValueWasMade = True
-                                            End If
+                                            ' A decimal or an out-of-range number for a whole-number field does not
+                                            ' convert; the field keeps its old value and the message below says so.
+                                            Try
+                                                'Tests : Works know only nullable of single,Int64,int32
+                                                If Field.FieldType.AssemblyQualifiedName.Contains("[System.Single") Then
+                                                    ' A Single? field is parsed as Double and then
+                                                    ' narrowed to Single.
+                                                    Dim value As Single? = TXTB.Text.GetValueOrNull(Of Double)()
+                                                    Field.SetValue(Obj, value)
+                                                    SetOfValueWasMade = True
+                                                End If
+                                                If Field.FieldType.AssemblyQualifiedName.Contains("[System.Int64") Then
+                                                    Dim value As Int64? = TXTB.Text.GetValueOrNull(Of Int64)()
+                                                    Field.SetValue(Obj, value)
+                                                    SetOfValueWasMade = True
+                                                End If
+                                                If Field.FieldType.AssemblyQualifiedName.Contains("[System.Int32") Then
+                                                    Dim value As Int32? = TXTB.Text.GetValueOrNull(Of Int32)()
+                                                    Field.SetValue(Obj, value)
+                                                    SetOfValueWasMade = True
+                                                End If
+                                            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException
+                                            End Try
 
                                             If Not SetOfValueWasMade Then MsgBox(Field.Name & " was not saved because error in handling values!")
                                         End If
@@ -271,10 +276,9 @@ Public Class Variablen
                         End If
                         If TypeOf C Is ComboBox Then
                             Dim CB As ComboBox = C
-                            ' A field that currently holds Nothing is not set from the combo box;
-                            ' the box shows "NULL" instead. Otherwise SelectedItem is stored,
-                            ' which is Nothing when only free text was typed.
-                            If Not Object.Equals(Field.GetValue(Obj), Nothing) Then Field.SetValue(Obj, CB.SelectedItem) Else CB.Text = "NULL"
+                            ' As in a text box, "NULL" sets the field to Nothing. Otherwise the
+                            ' picked item is stored, or the text when it is not in the list.
+                            If CB.Text = "NULL" Then Field.SetValue(Obj, Nothing) Else Field.SetValue(Obj, If(CB.SelectedItem, CB.Text))
                         End If
                         If TypeOf C Is CheckBox Then
                             Dim CB As CheckBox = C

@@ -290,9 +290,19 @@ Public Class frm_Map
     End Sub
 
     Private Sub frm_Map_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' A change to either the text boxes or the grids counts as unsaved.
+        ' A change to either the text boxes or the grids counts as unsaved. Yes writes them back into
+        ' the map, as the other older windows do; a grid's monster is stored by its szName.
         If Variablen.AnyChanced(CompareMaps) Or MapsAreDirty Then
-            MsgBox("You want to Save Changes?", MsgBoxStyle.YesNo)
+            If MsgBox("You want to Save Changes?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            UpdateClassObject(Me, "_map_", mMap)
+            If Not MapsAreDirty Then Exit Sub
+            Dim MonsterName = Function(Value As Object) If(TypeOf Value Is Monster.MonsterData, CType(Value, Monster.MonsterData).szName, CStr(Value))
+            mMap._rsMonster = (From Row As DataGridViewRow In dgv_MapMonster.Rows Where Not Row.IsNewRow
+                               Select New Map.Actor With {.Monster = MonsterName(Row.Cells(0).Value), .Probability = If(IsNumeric(Row.Cells(1).Value), CSng(Row.Cells(1).Value), Nothing)}).ToList
+            mMap._AppearingBoss = (From Row As DataGridViewRow In dgv_MapBoss.Rows Where Not Row.IsNewRow
+                                   Select New Map.Boss With {.BossMonster = MonsterName(Row.Cells(0).Value), .BossGuards = MonsterName(Row.Cells(1).Value),
+                                       .NumberOfBossGuards = If(IsNumeric(Row.Cells(2).Value), CInt(Row.Cells(2).Value), Nothing),
+                                       .BossAppearingHours = CStr(Row.Cells(3).Value).Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(Hour) CType(CInt(Hour), Integer?)).ToList}).ToList
         End If
     End Sub
 

@@ -25,8 +25,10 @@ Public Class OlderWindowTests
         Assert.Equal("8", Windows(Of frm_Monster).Single.tb_Monster_Level.Text)
 
         Window.tb_Item_EnglishName.Text = "Old Sword"
-        Assert.Equal({"Save Item WA101.txt ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
+        Window.tb_Item_Price.Text = "1,5"
+        Assert.Equal({"Save Item WA101.txt ?", "Price was not saved because error in handling values!"}, Answering(DialogResult.Yes, Sub() Window.Close()))
         Assert.Equal("Old Sword", Sword.EnglishName)
+        Assert.Equal(400, Sword.Price)
         Assert.Equal(255, Sword.EffectColorRed)
     End Sub
 
@@ -59,12 +61,15 @@ Public Class OlderWindowTests
         Assert.Equal({"Save Monster hopy.inf ?"}, Answering(DialogResult.Yes, Sub() Window.Close()))
         Assert.Equal({30, 20, 10}, Hopy._FallItems.Select(Function(Drop) Drop.Rate))
 
+        Hopy.Type = Nothing
         Dim Again As New frm_Monster(Hopy)
+        Again.tb_Monster_Type.SelectedItem = Monster.Monster_Type.Mutant
         Raise(Again.dgv_DropList, "OnDragDrop", New DragEventArgs(New DataObject(Variablen.GetItemByItemCode("OS101")), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Again.tb_Monster_Level.Text = "9"
         Assert.Equal({"Save Monster hopy.inf ?"}, Answering(DialogResult.Yes, Sub() Again.Close()))
         Assert.Equal(9, Hopy.Level)
         Assert.Equal({"OS101"}, Hopy._FallItems.Last.Items)
+        Assert.Equal(Monster.Monster_Type.Mutant, Hopy.Type)
     End Sub
 
     <Fact>
@@ -83,6 +88,14 @@ Public Class OlderWindowTests
         Raise(Window.dgv_MapMonster, "OnDragDrop", New DragEventArgs(New DataObject(GetType(ListViewItem).FullName, Window.lv_Map_Monster.Items(0)), 0, -1000, -1000, DragDropEffects.Move, DragDropEffects.Move))
         Assert.Equal(Rows + 1, Window.dgv_MapMonster.Rows.Count)
         Assert.Single(Answering(DialogResult.No, Sub() Window.Close()))
+
+        Dim Field As Map.MapData = Variablen.DataTable_Map.Rows(0)("Object")
+        Dim Again As New frm_Map(Field)
+        Again.tb_Map_LimitMax.Text = "41"
+        Raise(Again.dgv_MapMonster, "OnDragDrop", New DragEventArgs(New DataObject(GetType(ListViewItem).FullName, Again.lv_Map_Monster.Items(1)), 0, -1000, -1000, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Single(Answering(DialogResult.Yes, Sub() Again.Close()))
+        Assert.Equal(41, Field.LimitMax)
+        Assert.Equal({"hopy", "bargon", "bargon"}, Field._rsMonster.Select(Function(Actor) Actor.Monster))
     End Sub
 
 End Class

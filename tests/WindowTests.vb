@@ -245,13 +245,16 @@ Public Class WindowTests
 
         Editor.tb_Monster_Exp.Text = "999"
         Editor.tb_Monster_Level.Text = "x"
+        Editor.tb_Monster_Defence.Text = "30,5"
         Editor.dgv_DropList.Rows(1).Cells("Rate").Value = 20
         Dim Shown As List(Of String) = Answering(DialogResult.Yes, Sub() Window.Close())
         Assert.Equal("Save Monster hopy.inf ?", Shown(0))
         Assert.Contains("must be of type number", Shown(1))
+        Assert.Equal("Defence was not saved because error in handling values!", Shown(2))
         Dim Saved As Monster.MonsterData = Monster.Load(Path.Combine(Variablen.PathOfMonsters, "hopy.inf"))
         Assert.Equal(999, Saved.Exp)
         Assert.Equal(8, Saved.Level)
+        Assert.Equal(30, Saved.Defence)
         Assert.Equal({30, 20, 10}, Saved._FallItems.Select(Function(Drop) Drop.Rate))
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfMonsters, "PriTaTor_Backup")))
     End Sub
