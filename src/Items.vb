@@ -1004,9 +1004,10 @@ Public Class Items
 
         'Full Text file procession
         'Step 1 Check if all required commands are avaible
+        Dim LoadedText As List(Of String) = ThisItem._FullTextFile
         ThisItem._FullTextFile = GetBaseItem()
-        ' From here on _FullTextFile holds the template, and the lines read from the item file are
-        ' gone from the item. On the early exit below the item is left holding the raw template.
+        ' From here on _FullTextFile holds the template. On the early exit below the item gets back
+        ' the lines read from its file, so a save writes the file unchanged.
         Dim FoundAll As Boolean = True
         ' Every field of iniCodes is a required template command. The template, not the item, must
         ' contain all of them before anything is rebuilt.
@@ -1029,7 +1030,10 @@ Public Class Items
         Next
         'End Step 1
         'Step 2 Load data and combine it to ItemConfigFinal
-        If FoundAll = False Then Exit Function
+        If FoundAll = False Then
+            ThisItem._FullTextFile = LoadedText
+            Exit Function
+        End If
         'There is an error and we stop now
         '*********************************************************************************************************************************
         For i As Integer = 0 To ThisItem._FullTextFile.Count - 1

@@ -151,6 +151,10 @@ Public Class Map
                     Dim Data As String = Zeile.Remove(0, Zeile.IndexOf(Chr(34)))
                     Zeile = Command & Data
                 End If
+                ' A line under an English command name is read as the Korean command it stands for.
+                For Each Names As String() In {({iniCodes.LimitMax2, iniCodes.LimitMax}), ({iniCodes.OpenLimit2, iniCodes.OpenLimit}), ({iniCodes.rsMonster2, iniCodes.rsMonster}), ({iniCodes.AppearingBoss2, iniCodes.AppearingBoss})}
+                    If Zeile.StartsWith(Names(0)) Then Zeile = Names(1) & Zeile.Substring(Names(0).Length)
+                Next
                 Try
                     Dim kennwortVorgefunden As Boolean = False
                     For Each column In GetType(Map.iniCodes).GetFields
@@ -192,7 +196,7 @@ Public Class Map
                             ' line, and the boss is not added.
                             Guards = System.Text.RegularExpressions.Regex.Replace(Values(2), "[ \t]+", " ").Split(" ")
                             If Guards.Length > 1 Then ThisBoss.NumberOfBossGuards = Guards(0)
-                            If Guards.Length > 2 Then
+                            If Guards.Length > 1 Then
                                 For i = 1 To Guards.Length - 1
                                     ThisBoss.BossAppearingHours.Add(Guards(i))
                                 Next
@@ -298,12 +302,15 @@ Public Class Map
         Dim LineChanged As Boolean = False
 
         'First copy from basemap list to FullTextFile;
+        Dim LoadedText As List(Of String) = ThisMap._FullTextFile
         ThisMap._FullTextFile = GetBaseMap()
 
         Dim CommandExist As Boolean = False
+        Dim AllCommandsExist As Boolean = True
         ' Every iniCodes constant must appear in the template, compared after whitespace is
         ' collapsed.
         For Each command As FieldInfo In GetType(iniCodes).GetFields
+            CommandExist = False
             For Each Line As String In ThisMap._FullTextFile
                 Line = System.Text.RegularExpressions.Regex.Replace(Line, "[ \t]+", " ")
                 ' For Const fields the object passed to GetValue is ignored, so passing the Type
@@ -311,11 +318,14 @@ Public Class Map
                 If Line.StartsWith(command.GetValue(GetType(iniCodes))) Then CommandExist = True
             Next
             If Not CommandExist Then
+                AllCommandsExist = False
                 Logfile.Write("Error saving map " & ThisMap.FileName & "! Cant find Command " & command.GetValue(GetType(iniCodes)) & "(Name: " & command.Name & " in BaseMap File! Please add this Command in BaseMap File!", Logfile.Priority.Message, Nothing)
                 MessageBox.Show("Error in saving map! No data changed in file " & ThisMap.FileName & "! Please check the Logfile!", "Save map", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Next
-        If Not CommandExist Then
+        If Not AllCommandsExist Then
+            ' The map keeps the text it was loaded with, so a save writes the file unchanged.
+            ThisMap._FullTextFile = LoadedText
             Exit Function
         End If
 

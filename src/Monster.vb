@@ -1212,7 +1212,9 @@ Public Class Monster
 
         Dim IsFallItems As Boolean = False
         ' The template replaces the loaded text, so any line of the original file that is not in
-        ' the template is lost after this step.
+        ' the template is lost after this step. A template that lacks a command gives the loaded
+        ' text back.
+        Dim LoadedText As List(Of String) = ThisMonster._FullTextFile
         ThisMonster._FullTextFile = GetBaseMonster()
 
         Dim wasIn As Boolean = False
@@ -1238,6 +1240,7 @@ Public Class Monster
         Next
 
         If Not AllCommandsIn Then
+            ThisMonster._FullTextFile = LoadedText
             Return False
         End If
 

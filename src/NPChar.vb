@@ -914,11 +914,14 @@ Public Class NPChar
         ' The NPC's own lines are discarded here and replaced by a new read of BaseNPC.txt. Text
         ' is rebuilt from the template's layout and the NPC's field values, not from the file that
         ' was loaded.
+        Dim LoadedText As List(Of String) = ThisNPC._FullTextFile
         ThisNPC._FullTextFile = GetBaseNPC()
 
         Dim CMDisOk As Boolean
+        Dim AllCMDsOk As Boolean = True
         CMDisOk = False
         For Each C_Info In GetType(NPChar.NPC_Commands).GetFields()
+            CMDisOk = False
 
             For Each line In ThisNPC._FullTextFile
 
@@ -930,12 +933,15 @@ Public Class NPChar
                 End If
             Next
             If Not CMDisOk Then
+                AllCMDsOk = False
                 Logfile.Write(String.Format("Error saving npc {0}! Cant find Command {1}(Name: {2} in BaseNPC File! Please add this Command in BaseMap File!", ThisNPC.FileName, C_Info.GetValue(GetType(NPChar.NPC_Commands)), C_Info.Name), Logfile.Priority.Message, Nothing)
                 MessageBox.Show(String.Format("Error in saving map! No data changed in file {0}! Please check the Logfile!", ThisNPC.FileName), "Save map", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Next
-        If CMDisOk = False Then
+        If AllCMDsOk = False Then
+            ' A template that lacks a command gives the NPC back the text it was loaded with.
+            ThisNPC._FullTextFile = LoadedText
         Else
             Dim line As String
             For index = 0 To ThisNPC._FullTextFile.Count - 1

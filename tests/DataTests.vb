@@ -25,6 +25,12 @@ Public Class DataTests
         Assert.Equal("Long Sword", Again.ZhoonName.J_Name)
         Dim Comments = Lines(Path.Combine(Variablen.PathOfItems, "WA101.txt")).Where(Function(Line) Line.StartsWith("//")).ToList
         Assert.Equal(Comments.Distinct.Count, Comments.Count)
+        Again.Price = 1
+        SaveWithoutTemplateLine("BaseItem.txt", Items.iniCodes.Price, Sub()
+                                                                          Items.UpdateItemTextFile(Again)
+                                                                          Items.SaveItemFile(Again, False)
+                                                                      End Sub)
+        Assert.Equal(999, New Items().Load(Path.Combine(Variablen.PathOfItems, "WA101.txt")).Price)
 
         Dim Ring As String = Path.Combine(Variablen.PathOfItems, "OR101.txt")
         File.WriteAllLines(Ring, {"*ÄÚµå " & vbTab & "OR101", "*´ëÀÚ¿¬ " & vbTab & "10 20", "**°ø°Ý·Â " & vbTab & "3 7", "**¶óÀÌÇÁÃß°¡ " & vbTab & "15"}, Text.Encoding.GetEncoding(1252))
@@ -71,6 +77,12 @@ Public Class DataTests
         Assert.Equal({30, 10}, Again._FallItems.Select(Function(Drop) Drop.Rate))
         Assert.Equal({"GOLD 100 200"}, Again._FallItems(1).Items)
         Assert.Equal("Hopy", Again.ZhoonName.J_Name)
+        Again.Exp = 1
+        SaveWithoutTemplateLine("BaseMonster.txt", Monster.Monster_Commands.Exp, Sub()
+                                                                                     Monster.UpdateMonsterTextFile(Again)
+                                                                                     Monster.SaveMonsterFile(Again, False)
+                                                                                 End Sub)
+        Assert.Equal(777, Monster.Load(Path.Combine(Variablen.PathOfMonsters, "hopy.inf")).Exp)
     End Sub
 
     <Fact>
@@ -100,6 +112,20 @@ Public Class DataTests
         Assert.Equal({"hopy"}, Again._rsMonster.Select(Function(Actor) Actor.Monster))
         Assert.Equal(3, Again._AppearingBoss(0).NumberOfBossGuards)
         Assert.Equal({10, 14}, Again._AppearingBoss(0).BossAppearingHours.Select(Function(Hour) Hour.Value))
+        Field.OpenLimit = 1
+        SaveWithoutTemplateLine("BaseMap.txt", Map.iniCodes.OpenLimit, Sub()
+                                                                           Map.UpdateMapTextFile(Field)
+                                                                           Map.SaveMapFile(Field, False)
+                                                                       End Sub)
+        Assert.Equal(9, Map.Parse(Path.Combine(Variablen.PathOfMaps, "field01.spm")).OpenLimit)
+
+        Dim English As String = Path.Combine(Variablen.PathOfMaps, "field02.spm")
+        File.WriteAllLines(English, {"*MAX_ACTOR " & vbTab & "5", "*ACTOR " & vbTab & Chr(34) & "hopy" & Chr(34) & vbTab & "50", Map.iniCodes.AppearingBoss & vbTab & Chr(34) & "bargon" & Chr(34) & vbTab & Chr(34) & "hopy" & Chr(34) & vbTab & "2 10"}, Text.Encoding.GetEncoding(1252))
+        Dim Other As Map.MapData = Map.Parse(English)
+        Assert.Equal(5, Other.OpenLimit)
+        Assert.Equal(50, Other._rsMonster.Single.Probability)
+        Assert.Equal(2, Other._AppearingBoss(0).NumberOfBossGuards)
+        Assert.Equal({10}, Other._AppearingBoss(0).BossAppearingHours.Select(Function(Hour) Hour.Value))
     End Sub
 
     <Fact>
@@ -120,6 +146,9 @@ Public Class DataTests
         Assert.Equal({"DA101"}, Again._SellDefenceItem)
         Assert.Equal({"Welcome!"}, Again.ZhoonName.J_Chat)
         Assert.Single(Directory.GetFiles(Path.Combine(Variablen.PathOfNPC, "PriTaTor_Backup")))
+        Again.Level = 1
+        SaveWithoutTemplateLine("BaseNPC.txt", NPChar.NPC_Commands.Level, Sub() NPChar.SaveNPCFile(Again, False))
+        Assert.Equal(25, NPChar.Load(Path.Combine(Variablen.PathOfNPC, "npc01.npc")).Level)
 
         Dim Guard As String = Path.Combine(Variablen.PathOfNPC, "npc02.npc")
         File.WriteAllLines(Guard, {"*Name " & vbTab & Chr(34) & "Guard" & Chr(34), "*·¹º§ " & vbTab & "3"}, Text.Encoding.GetEncoding(1252))

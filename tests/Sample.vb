@@ -80,6 +80,21 @@ Public Module Sample
     End Sub
 
     ''' <summary>
+    ''' Runs Save, answering its message boxes, while the template beside the program lacks the
+    ''' line of Command; then puts the template back.
+    ''' </summary>
+    Public Sub SaveWithoutTemplateLine(Template As String, Command As String, Save As Action)
+        Dim Found As String = Path.Combine(Application.StartupPath, Template)
+        Dim Before As Byte() = File.ReadAllBytes(Found)
+        Try
+            File.WriteAllLines(Found, Lines(Found).Where(Function(Line) Not Line.StartsWith(Command)), Text.Encoding.GetEncoding(1252))
+            Assert.NotEmpty(Answering(DialogResult.OK, Save))
+        Finally
+            File.WriteAllBytes(Found, Before)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The lines of a game file, read in code page 1252.
     ''' </summary>
     Public Function Lines(File As String) As String()
